@@ -95,6 +95,7 @@ Partial Class FormSYSINFO
         '
         'DataGrid1
         '
+        Me.DataGrid1.AllowUserToAddRows = False
         Me.DataGrid1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.DataGrid1.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill

@@ -113,11 +113,11 @@ Partial Public Class FormSYSINFO
                 DataGrid1(COL_NO, cnt).Value = CStr(cnt)
                 DataGrid1(COL_MODEL, cnt).Value = card.Details.cardName
                 Select Case (card.Details.busType)
-                    Case DIO_TC.BusTypes.ISA_BUS
+                    Case DIO_TC.BusTypes.ISA
                         DataGrid1(COL_BUS, cnt).Value = "ISA"
-                    Case DIO_TC.BusTypes.PCI_BUS
+                    Case DIO_TC.BusTypes.PCI
                         DataGrid1(COL_BUS, cnt).Value = "PCI"
-                    Case DIO_TC.BusTypes.USB_BUS
+                    Case DIO_TC.BusTypes.USB
                         DataGrid1(COL_BUS, cnt).Value = "USB"
                     Case Else
                         DataGrid1(COL_BUS, cnt).Value = "Unknown"
