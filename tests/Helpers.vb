@@ -41,9 +41,24 @@ Public Module Helpers
     End Function
 
     ''' <summary>Raises a control's event the way a user's action does, e.g. "OnSelectionChangeCommitted".</summary>
-    Public Sub Raise(c As Control, onEvent As String)
-        c.GetType().GetMethod(onEvent, Flags, Nothing, {GetType(EventArgs)}, Nothing).Invoke(c, {EventArgs.Empty})
+    Public Sub Raise(c As Control, onEvent As String, Optional args As EventArgs = Nothing)
+        Dim a As EventArgs = If(args, EventArgs.Empty)
+        c.GetType().GetMethod(onEvent, Flags, Nothing, {a.GetType()}, Nothing).Invoke(c, {a})
     End Sub
+
+    ''' <summary>The stand-in's trace of the calls that action makes, one line a call.</summary>
+    Public Function Traced(action As Action) As String()
+        Dim file As String = IO.Path.GetTempFileName()
+        Setting("TRACE", file)
+        Try
+            action()
+        Finally
+            Setting("TRACE", Nothing)
+        End Try
+        Dim lines = IO.File.ReadAllLines(file)
+        IO.File.Delete(file)
+        Return lines.Select(Function(l) l.Replace("dio_tc: ", "")).ToArray()
+    End Function
 
     ''' <summary>Picks an item as a user does: the index changes and the commit event follows.</summary>
     Public Sub Choose(combo As ComboBox, index As Integer)

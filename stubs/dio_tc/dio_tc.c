@@ -67,7 +67,7 @@ static const struct model {
 /* Alternative model numbers that only BoardTypeMatchesModel knows. */
 static const short alt[][2] = {{236, 15}, {3236, 20}, {3215, 21}, {3272, 22}};
 
-struct counter { short mode, clock, gate, status; int32_t count; float freq; };
+struct counter { short mode, clock, gate, status, no_count; int32_t count; float freq; };
 struct card {
     int type, hw;                    /* type -1: not set up */
     uint32_t latch[6]; char input[6][4]; short width[6];
@@ -155,7 +155,7 @@ static void reset_card(struct card *c, int type, int hw) {
     for (int g = 0; g < 6; g++) {
         c->width[g] = 1;
         memset(c->input[g], 1, 4);
-        for (int ch = 0; ch < 3; ch++) c->ct[g][ch].status = 0x70; /* NULL COUNT, low/high byte */
+        for (int ch = 0; ch < 3; ch++) c->ct[g][ch] = (struct counter){.status = 0x70, .no_count = 1};
     }
 }
 
@@ -381,26 +381,28 @@ short TCsetGate(short h, short chip, short chan, short gate) {
     return trace(r, "TCsetGate(%d, %d, %d, %d)", h, chip, chan, gate);
 }
 
-/* Status byte: 128 = OUT, 64 = NULL COUNT, 48 = low/high byte access, mode in bits 1-3. */
+/* Status byte: 128 = OUT, 64 = NULL COUNT, 48 = low/high byte access, mode in bits 1-3. A mode
+ * leaves NULL COUNT set until a count is written; a count is taken by the first read after it. */
 short TCsetMode(short h, short chip, short chan, short mode) {
     short r;
     struct counter *t = counter_of(h, chip, chan, &r);
     if (t && (mode < 0 || mode > 5)) r = ERRDATA;
-    if (r == OK) { t->mode = mode; t->status = (mode ? 128 : 0) | 64 | 48 | mode << 1; }
+    if (r == OK) { t->mode = mode; t->no_count = 1; t->status = (mode ? 128 : 0) | 64 | 48 | mode << 1; }
     return trace(r, "TCsetMode(%d, %d, %d, %d)", h, chip, chan, mode);
 }
 
 short TCsetCount(short h, short chip, short chan, int32_t count) {
     short r;
     struct counter *t = counter_of(h, chip, chan, &r);
-    if (t) { t->count = count; t->status |= 64; }
+    if (t) { t->count = count; t->no_count = 0; t->status |= 64; }
     return trace(r, "TCsetCount(%d, %d, %d, %d)", h, chip, chan, count);
 }
 
 short TCgetCount(short h, short chip, short chan, int32_t *count) {
     short r;
     struct counter *t = counter_of(h, chip, chan, &r);
-    if (t) { *count = t->count; t->status &= ~64; }
+    if (t) *count = t->count;
+    if (t && !t->no_count) t->status &= ~64;
     return trace(r, "TCgetCount(%d, %d, %d) -> %d", h, chip, chan, t ? *count : 0);
 }
 
