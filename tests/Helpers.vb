@@ -74,7 +74,8 @@ Public Module Helpers
             Sub()
                 For Each f As Form In Application.OpenForms
                     If f.Modal Then
-                        text = String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)) & " " & f.Text
+                        text = f.Text & " " & String.Join(" ", f.GetType().GetFields(Flags).
+                            Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) x.GetValue(f)))
                         f.Close()
                         closer.Stop()
                         Exit For

@@ -83,7 +83,7 @@ struct userint {
     callback_t cb; bcallback_t bcb; void *wParam;
     uint32_t size, pos, need, ready; double next; int32_t buf[MAXBUF];
 };
-struct evcount { int used, h, rate; double start; };
+struct evcount { int used, h, chip, chan, rate; double start; };
 struct pwm { int used, h, chip, chan, gate, run_pulse, run_train; double duty, freq; };
 
 static struct card cards[MAXCARDS];
@@ -434,8 +434,11 @@ short TCsetEventCounter(short h, short chip, short chan, short evck) {
     short r;
     pthread_mutex_lock(&mu);
     if (counter_of(h, chip, chan, &r)) {
-        r = new_slot(evs, sizeof evs[0]);
-        if (r >= 0) evs[r] = (struct evcount){1, h, evck >= 0 && evck < 12 ? clock_rate[evck] : 0, now()};
+        for (int i = 0; i < MAXHANDLES; i++)  /* a channel counts for one event counter at a time */
+            if (evs[i].used && evs[i].chip == chip && evs[i].chan == chan && handles[evs[i].h].card == handles[h].card)
+                r = ERRCHAN;
+        if (r == OK) r = new_slot(evs, sizeof evs[0]);
+        if (r >= 0) evs[r] = (struct evcount){1, h, chip, chan, evck >= 0 && evck < 12 ? clock_rate[evck] : 0, now()};
     }
     pthread_mutex_unlock(&mu);
     return trace(r, "TCsetEventCounter(%d, %d, %d, %d)", h, chip, chan, evck);
