@@ -110,7 +110,7 @@ Partial Public Class FormPWM
                     LabelOutput.Text = "The output will be on PIN 18"
                 End If
 
-            Case 3236
+            Case 36
 
                 If (chip = 16) Then
                     If (index = 0) Then LabelOutput.Text = "The output will be on PIN 29"
