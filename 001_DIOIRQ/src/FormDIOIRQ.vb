@@ -301,6 +301,22 @@ Public Class FormDIOIRQ
 
     End Function
 
+    Private Sub ButtonGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ButtonGo.Enabled = False
+        ButtonStop.Enabled = True
+        Norrabex.DIO_TC.DIO_TC.enableInterrupts(G_CardHandle)
+        If (G_UseTimer = True) Then
+            Timer1.Enabled = True
+        End If
+        ' The service threads start on the first Go; a later Go finds them still waiting.
+        If (G_UseThread = True) Then
+            G_WriteThread.Start()
+            If Not (G_ReadThread Is Nothing) Then
+                G_ReadThread.Start()
+            End If
+        End If
+    End Sub
+
     Private Sub ButtonStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonStop.Click
         ButtonGo.Enabled = True
         ButtonStop.Enabled = False

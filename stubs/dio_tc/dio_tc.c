@@ -171,6 +171,7 @@ static struct card *chip_of(short h, short chip, int kind, short *err) {
     if (!c) return NULL;
     *err = ERRSUPPORT;
     if (chip < 0 || chip > 20 || chip % 4 || models[c->type].chips[chip / 4] != kind) return NULL;
+    *err = OK;
     return c;
 }
 
@@ -610,10 +611,17 @@ static void fire(struct userint *u, struct card *c, int *call, uint32_t *data) {
     }
 }
 
+/* Raises the user interrupts while any is set; it ends with the last, so a program can exit. */
 static void *irq_thread(void *arg) {
     (void)arg;
     for (;;) {
         usleep(1000);
+        pthread_mutex_lock(&mu);
+        int any = 0;
+        for (int i = 0; i < MAXHANDLES; i++) any |= ints[i].used;
+        if (!any) irq_thread_started = 0;
+        pthread_mutex_unlock(&mu);
+        if (!any) return NULL;
         for (int i = 0; i < MAXHANDLES; i++) {
             pthread_mutex_lock(&mu);
             struct userint *u = &ints[i];
