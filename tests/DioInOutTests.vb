@@ -29,6 +29,19 @@ Public Class DioInOutTests
     End Sub
 
     <Fact>
+    Public Sub APci263DrivesPortsAAndBAsOutputs()
+        Using form = Registered("PCI263")
+            Assert.True(Ctl(Of RadioButton)(form, "OptOut1").Checked)
+            Ctl(Of CheckBox)(form, "CB03").Checked = True
+            Ctl(Of CheckBox)(form, "CB12").Checked = True
+            Dim h = CShort(Member(form, "G_CardHandle")), a, b As Integer
+            DIO_TC.DIOgetData(h, 0, 3, a)
+            DIO_TC.DIOgetData(h, 0, 12, b)
+            Assert.Equal({1, 1}, {a, b})
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AnInputGroupShowsTheExternalPatternAndLocksItsBoxes()
         Setting("INPUTS", "0=0xA500")
         Using form = Registered("PCI215")

@@ -39,10 +39,11 @@ Public Class PwmTests
     Public Sub TheTrainFollowsStartSlidersPauseAndStop()
         Using form = Registered("PCIe236")
             Choose(Ctl(Of ComboBox)(form, "comboChan"), 1)
+            Ctl(Of TrackBar)(form, "TrackBarMS").Value = 100
             Dim h = Handle(form)
             Dim trace = Traced(Sub() Ctl(Of Button)(form, "BtnStart").PerformClick())
             Assert.Equal($"DIOsetOutputConfig({h}, 16, 9, 0, 6) = 0", trace(0))
-            Assert.Matches($"^TCsetPWMTrain\({h}, 16, 1, -1, -1, 0, 0.5, 2(499|500)\.\d+\) = (\d+)$", trace(1))
+            Assert.Matches($"^TCsetPWMTrain\({h}, 16, 1, -1, -1, 0, 0.9, 2(499|500)\.\d+\) = (\d+)$", trace(1))
             Dim train = trace(1).Split("="c)(1).Trim()
             Dim freq = Ctl(Of TrackBar)(form, "TrackBarFreq")
             trace = Traced(Sub() freq.Value = freq.Maximum)
@@ -61,5 +62,13 @@ Public Class PwmTests
             Assert.True(Ctl(Of ComboBox)(form, "comboChip").Enabled)
             Assert.True(Ctl(Of Button)(form, "BtnStart").Enabled)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub ClosingFreesTheTrainAndTheBoard()
+        Dim form = Registered("PCI215"), h = Handle(form)
+        Dim train = Traced(Sub() Ctl(Of Button)(form, "BtnStart").PerformClick())(0).Split("="c)(1).Trim()
+        Dim trace = Traced(Sub() Ctl(Of Button)(form, "BtnQuit").PerformClick())
+        Assert.Equal({$"TCfreePWMTrain({h}, {train}) = 0", $"FreeBoard({h}) = 0"}, trace)
     End Sub
 End Class

@@ -47,6 +47,23 @@ Public Class TcCountTests
     End Sub
 
     <Fact>
+    Public Sub AFailedReadStopsThePollingInHexToo()
+        Using form = Started(5)
+            Ctl(Of CheckBox)(form, "checkBoxHex").Checked = True
+            DIO_TC.TCfreeEventCounter(CShort(Member(form, "G_CardHandle")), CShort(Member(form, "G_CounterHandle")))
+            Pump(300)
+            Assert.False(CType(Member(form, "Timer1"), Timer).Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ClosingFreesTheCounterAndTheBoard()
+        Dim form = Started(5), h = CShort(Member(form, "G_CardHandle")), counter = CShort(Member(form, "G_CounterHandle"))
+        Dim trace = Traced(Sub() Ctl(Of Button)(form, "BtnQuit").PerformClick())
+        Assert.Equal({$"TCfreeEventCounter({h}, {counter}) = 0", $"FreeBoard({h}) = 0"}, trace)
+    End Sub
+
+    <Fact>
     Public Sub ARefusedStartShowsTheErrorAndStaysEnabled()
         Setting("BOARDS", "PCI215")
         Using form = Start(New FormTCCount())

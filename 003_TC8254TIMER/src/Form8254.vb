@@ -576,7 +576,7 @@ Public Class Form8254
         SetupComboPins()
         FixComboClock()
 
-        ComboChip.SelectedIndex = 0
+        ComboChip.SelectedIndex = DefaultChipIndex
         InTimer = False
         ' Polling starts only after every chip has been initialized, and each tick reads only the
         ' chip in G_Chip.

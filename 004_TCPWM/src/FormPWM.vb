@@ -248,7 +248,7 @@ Partial Public Class FormPWM
     End Sub
 
 
-    Private Sub FormPWM_Leave(sender As Object, e As EventArgs) Handles Me.Leave
+    Private Sub FormPWM_FormClosed(sender As Object, e As EventArgs) Handles Me.FormClosed
         ' Unregister all cards
         cards.Clear()
         If G_PWMHandle >= 0 Then
@@ -448,8 +448,9 @@ Partial Public Class FormPWM
 
         End Select
 
-        ' The ratio runs from 0 to 1: 500/1000 gives 0.5.
-        leftMS = TrackBarMS.Value / TrackBarMS.Maximum
+        ' The ratio runs from 0 to 1: 500/1000 gives 0.5. It is inverted for the Mark/Space
+        ' direction, as in TrackBarMS_ValueChanged.
+        leftMS = 1.0 - TrackBarMS.Value / TrackBarMS.Maximum
 
 
         log10max = Math.Log10(5000000.0)

@@ -8,8 +8,8 @@ Public Class FormMeter
   Private G_Diff As Boolean
 
   ''' <summary>
-  ''' A value of -1 means no board is registered. FormMeter_Leave frees the board only when the
-  ''' handle is 0 or more.
+  ''' A value of -1 means no board is registered. FormMeter_FormClosed frees the board only when
+  ''' the handle is 0 or more.
   ''' </summary>
   Private G_CardHandle As Int16 = -1
 
@@ -103,7 +103,7 @@ Public Class FormMeter
   End Sub
 
   '*****Tidy up here
-  Private Sub FormMeter_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Leave
+  Private Sub FormMeter_FormClosed(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.FormClosed
     cards.Clear()
     If G_CardHandle >= 0 Then
       Norrabex.DIO_TC.DIO_TC.FreeBoard(G_CardHandle)

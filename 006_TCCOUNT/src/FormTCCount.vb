@@ -11,7 +11,7 @@ Public Class FormTCCount
     End Class
 
     Dim cards As ArrayList
-    Dim AllGroups(6) As String
+    Dim AllGroups(5) As String
     ''' <summary>
     ''' -1 means nothing is claimed; the handlers test for &gt;= 0 before using a handle.
     ''' </summary>
@@ -118,7 +118,7 @@ Public Class FormTCCount
         Me.SetBoardList(CardList)
     End Sub
 
-    Private Sub FormTCCount_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Leave
+    Private Sub FormTCCount_FormClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.FormClosed
 
         cards.Clear()
         'if a counter set then stop it
@@ -126,9 +126,9 @@ Public Class FormTCCount
             TCfreeEventCounter(G_CardHandle, G_CounterHandle)
         End If
 
-        'if a card set then free the event counter
+        'if a card set then free the card
         If (G_CardHandle >= 0) Then
-            TCfreeEventCounter(G_CardHandle, G_CounterHandle)
+            FreeBoard(G_CardHandle)
         End If
 
     End Sub
@@ -184,6 +184,10 @@ Public Class FormTCCount
                 CorrectGroupHandle = Group
             End If
         Next
+        If (CorrectGroupHandle < 0) Then
+            BtnStart.Enabled = False
+            comboChip.Items.Add("NONE")
+        End If
 
         '-----------------------------------------
         'GET CLOCK: Read clock on board
@@ -278,14 +282,14 @@ Public Class FormTCCount
                 textBoxCount.Text = "0x" & ValueRead.ToString("X")
             Else
                 textBoxCount.Text = ValueRead.ToString()
-                ' A positive result lights the overflow LED (image 1). Any other nonzero result
-                ' stops the polling.
-                If Result > 0 Then
-                    labelCounterOverflow.ImageIndex = 1
-                ElseIf Result <> 0 Then
-                    'Stop timer when error is detected
-                    Timer1.Enabled = False
-                End If
+            End If
+            ' A positive result lights the overflow LED (image 1). Any other nonzero result
+            ' stops the polling.
+            If Result > 0 Then
+                labelCounterOverflow.ImageIndex = 1
+            ElseIf Result <> 0 Then
+                'Stop timer when error is detected
+                Timer1.Enabled = False
             End If
             InTimer = False
         End If

@@ -291,10 +291,12 @@ Public Class FormDIO
             OptOut0.Checked = True
             OptOut0.Enabled = False
             OptIn0.Enabled = False
+            Norrabex.DIO_TC.DIO_TC.DIOsetMode(G_CardHandle, CType(TabPPIChip(0).offset, Int16), 0, 0)
 
             OptOut1.Checked = True
             OptOut1.Enabled = False
             OptIn1.Enabled = False
+            Norrabex.DIO_TC.DIO_TC.DIOsetMode(G_CardHandle, CType(TabPPIChip(0).offset, Int16), 1, 0)
         End If
         SwitchingPPI = False
 

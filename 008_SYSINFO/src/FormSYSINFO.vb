@@ -89,10 +89,10 @@ Partial Public Class FormSYSINFO
                         ' The upper 16 bits hold the version: 33947679 \ 65536 = 518 (2 * 256
                         ' + 6), shown as "2.06".
                         EditDriverVersion.Text = (driverVersion \ 256) & "." & Format(driverVersion Mod 256, "00")
-
-                        ' We found a valid card, get 
-                        DIO_TC.FreeBoard(handle)
                     End If
+
+                    ' We found a valid card, get 
+                    DIO_TC.FreeBoard(handle)
                 End If
 
                 cnt += 1

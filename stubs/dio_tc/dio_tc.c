@@ -8,6 +8,8 @@
  *   DIO_TC_INPUTS=0=0xA500,8=0x12        external pattern on the lines of a PPI chip (chip=pattern)
  *   DIO_TC_ADC=3=16384,4=-8192           counts of the ADC channels (channel=count), others read 0
  *   DIO_TC_TRACE=1                       one line per call to standard error (a path: appended there)
+ *
+ * The library's data buffers (allocate, copy to and from, free) are plain memory here.
  */
 #include <pthread.h>
 #include <stdarg.h>
@@ -24,6 +26,8 @@
 #define ERRHANDLE -4
 #define ERRCHAN -5
 #define ERRDATA -6
+#define ERRRANGE -7
+#define ERRMEMORY -8
 
 #define MAXCARDS 256
 #define MAXHANDLES 64
@@ -743,4 +747,64 @@ short TCfreeUserInterrupt(short h, short hI) {
     if (u) { u->used = 0; pthread_cond_broadcast(&cv); }
     pthread_mutex_unlock(&mu);
     return trace(u ? OK : ERRHANDLE, "TCfreeUserInterrupt(%d, %d)", h, hI);
+}
+
+/* ---- data buffers: 16-bit "integer" and 32-bit "long" elements ---- */
+
+struct databuf { int used, width, nItems; char *data; };
+static struct databuf bufs[MAXHANDLES];
+
+static struct databuf *buf_of(short hB, int width) {
+    return hB >= 0 && hB < MAXHANDLES && bufs[hB].used && bufs[hB].width == width ? &bufs[hB] : NULL;
+}
+
+static short alloc_buf(int nItems, int width) {
+    pthread_mutex_lock(&mu);
+    short r = nItems < 1 ? ERRDATA : new_slot(bufs, sizeof bufs[0]);
+    if (r >= 0) bufs[r] = (struct databuf){1, width, nItems, calloc(nItems, width)};
+    if (r >= 0 && !bufs[r].data) { bufs[r].used = 0; r = ERRMEMORY; }
+    pthread_mutex_unlock(&mu);
+    return r;
+}
+
+static short free_buf(short hB, int width) {
+    pthread_mutex_lock(&mu);
+    struct databuf *b = buf_of(hB, width);
+    if (b) { free(b->data); b->used = 0; }
+    pthread_mutex_unlock(&mu);
+    return b ? OK : ERRHANDLE;
+}
+
+/* nItems elements from element start, into the buffer (toBuf) or out of it into mem. */
+static short copy_buf(short hB, int width, int start, int nItems, void *mem, int toBuf) {
+    pthread_mutex_lock(&mu);
+    struct databuf *b = buf_of(hB, width);
+    short r = !b ? ERRHANDLE : start < 0 || nItems < 0 || start + nItems > b->nItems ? ERRRANGE : OK;
+    if (r == OK) {
+        char *p = b->data + (size_t)start * width;
+        memcpy(toBuf ? p : mem, toBuf ? mem : p, (size_t)nItems * width);
+    }
+    pthread_mutex_unlock(&mu);
+    return r;
+}
+
+short allocateIntegerBuf(int nItems) { return trace(alloc_buf(nItems, 2), "allocateIntegerBuf(%d)", nItems); }
+short allocateLongBuf(int nItems) { return trace(alloc_buf(nItems, 4), "allocateLongBuf(%d)", nItems); }
+short freeIntegerBuf(short hiB) { return trace(free_buf(hiB, 2), "freeIntegerBuf(%d)", hiB); }
+short freeLongBuf(short hiB) { return trace(free_buf(hiB, 4), "freeLongBuf(%d)", hiB); }
+
+short copyToIntegerBuf(short hiB, int start, int nItems, int16_t *src) {
+    return trace(copy_buf(hiB, 2, start, nItems, src, 1), "copyToIntegerBuf(%d, %d, %d)", hiB, start, nItems);
+}
+
+short copyToLongBuf(short hiB, int start, int nItems, int32_t *src) {
+    return trace(copy_buf(hiB, 4, start, nItems, src, 1), "copyToLongBuf(%d, %d, %d)", hiB, start, nItems);
+}
+
+short copyFromIntegerBuf(short hiB, int start, int nItems, int16_t *dest) {
+    return trace(copy_buf(hiB, 2, start, nItems, dest, 0), "copyFromIntegerBuf(%d, %d, %d)", hiB, start, nItems);
+}
+
+short copyFromLongBuf(short hiB, int start, int nItems, int32_t *dest) {
+    return trace(copy_buf(hiB, 4, start, nItems, dest, 0), "copyFromLongBuf(%d, %d, %d)", hiB, start, nItems);
 }

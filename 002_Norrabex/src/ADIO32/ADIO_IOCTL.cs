@@ -238,13 +238,13 @@ namespace Norrabex.ADIO32
         /// All three views overlay the same 4 bytes. Writing one changes the others.
         /// </summary>
         [StructLayout(LayoutKind.Explicit)]
-        public struct TPORTDIOUNION
+        public unsafe struct TPORTDIOUNION
         {
             [FieldOffset(0)] public uint DataWord;
             /// <summary>
             /// Fixed at 4 bytes to match DataWord.
             /// </summary>
-            [FieldOffset(0)] [MarshalAs(UnmanagedType.ByValArray, SizeConst = 4)] public byte[] DataByte;
+            [FieldOffset(0)] public fixed byte DataByte[4];
             [FieldOffset(0)] public DIO_PORTRESOURCE Resource;
         }
 

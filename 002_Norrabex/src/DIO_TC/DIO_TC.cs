@@ -426,11 +426,11 @@ namespace Norrabex.DIO_TC
         public const uint PAT_STATUS_TS_REOCCURRED_OVERFLOW = (1 << 6);	/* Timestamps overflowed for 'reoccurred' buffer */
 
         /// <summary>
-        /// All three tick codes are 0 here.
+        /// One tick code for each unit, in the order ns, us, ms.
         /// </summary>
         public const short TSTICK_NS = 0;		/* Timestamp timer ticks in ns */
-        public const short TSTICK_US = 0;		/* Timestamp timer ticks in us */
-        public const short TSTICK_MS = 0;		/* Timestamp timer ticks in ms */
+        public const short TSTICK_US = 1;		/* Timestamp timer ticks in us */
+        public const short TSTICK_MS = 2;		/* Timestamp timer ticks in ms */
 
         /* Interrupt enhancement source constants */
         public const short INTENH_NORMAL = 0;	/* Normal operation, no interrupt enhancement */

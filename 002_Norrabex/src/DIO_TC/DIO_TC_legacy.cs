@@ -100,16 +100,31 @@ namespace Norrabex.DIO_TC
 
         /// <summary>
         /// Dest is marshalled as a single I2 value, so this overload cannot return an array of
-        /// elements to managed code.
+        /// elements to managed code. Use the short[] overload below for block copies.
         /// </summary>
         [DllImport("dio_tc.dll", EntryPoint = "copyFromIntegerBuf")]
         public static extern short copyFromIntegerBuf(short hiB, int start, int nItems, [Out][MarshalAs(UnmanagedType.I2)] object Dest);
 
         /// <summary>
-        /// Dest is marshalled as a single I4 value, with the same limit as copyFromIntegerBuf.
+        /// Typed overload. nItems 16-bit elements, from element start, are copied into dest;
+        /// nItems should not exceed dest.Length.
+        /// </summary>
+        [DllImport("dio_tc.dll", EntryPoint = "copyFromIntegerBuf")]
+        public static extern short copyFromIntegerBuf(short hiB, int start, int nItems, [Out] short[] dest);
+
+        /// <summary>
+        /// Dest is marshalled as a single I4 value, with the same limit as copyFromIntegerBuf. Use
+        /// the int[] overload below for block copies.
         /// </summary>
         [DllImport("dio_tc.dll", EntryPoint = "copyFromLongBuf")]
         public static extern short copyFromLongBuf(short hiB, int start, int nItems, [Out][MarshalAs(UnmanagedType.I4)] object Dest);
+
+        /// <summary>
+        /// Typed overload. nItems 32-bit elements, from element start, are copied into dest;
+        /// nItems should not exceed dest.Length.
+        /// </summary>
+        [DllImport("dio_tc.dll", EntryPoint = "copyFromLongBuf")]
+        public static extern short copyFromLongBuf(short hiB, int start, int nItems, [Out] int[] dest);
 
 
            // "slack" functions
