@@ -32,6 +32,17 @@ Public Class Tc8254Tests
     End Sub
 
     <Fact>
+    Public Sub ACardWithNoPinChoicesRegistersAndSwitchesChips()
+        Using form = Registered("PC212E")
+            Dim chips = Ctl(Of ComboBox)(form, "ComboChip")
+            Assert.Equal({"Z1", "Z2"}, chips.Items.Cast(Of String))
+            chips.SelectedIndex = 1
+            Assert.False(Ctl(Of ComboBox)(form, "ComboPins0").Visible)
+            Assert.Equal(20S, Member(form, "G_Chip"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AWrittenCountComesBackIntoItsLabel()
         Using form = Registered("PCI215")
             Dim count As Integer

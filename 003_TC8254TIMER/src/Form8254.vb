@@ -532,9 +532,11 @@ Public Class Form8254
                 ' WriteCount, ChangeMode and the others act on G_Group and G_Chip, so these are
                 ' pointed at each available chip in turn to load it with the control defaults.
                 ' SaveSettings stores the same defaults, so switching to that chip later shows
-                ' what the card holds.
+                ' what the card holds. The pin combos are built for the chip first, so the pin
+                ' index saved for it fits them when RestoreSettings puts it back.
                 G_Group = i
                 G_Chip = CType(4 * i, Int16)
+                SetupComboPins()
                 SaveSettings()          'Initialize the storage arrays from the controls
                 WriteCount(0)
                 WriteCount(1)
