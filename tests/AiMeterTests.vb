@@ -2,10 +2,8 @@ Imports AI_METER
 
 Public Class AiMeterTests
     Private Shared Function Reading(board As String, channel As Integer, range As String) As String
-        Setting("BOARDS", board)
         Setting("ADC", "2=1000,3=16384,4=-8192")
-        Using form = Start(New FormMeter())
-            Ctl(Of Button)(form, "BtnRegister").PerformClick()
+        Using form = Registered(Of FormMeter)(board)
             Ctl(Of RadioButton)(form, "radioButtonChan" & channel).Checked = True
             Ctl(Of RadioButton)(form, "radioButtonPCI230_" & range).Checked = True
             Pump(400)
@@ -28,10 +26,8 @@ Public Class AiMeterTests
 
     <Fact>
     Public Sub DiffDisablesTheOddChannelsAndReadsThePair()
-        Setting("BOARDS", "PCI230+")
         Setting("ADC", "2=1000,3=16384")
-        Using form = Start(New FormMeter())
-            Ctl(Of Button)(form, "BtnRegister").PerformClick()
+        Using form = Registered(Of FormMeter)("PCI230+")
             Ctl(Of RadioButton)(form, "radioButtonChan3").Checked = True
             Ctl(Of RadioButton)(form, "radioButtonPCI230_Diff").Checked = True
             Assert.True(Ctl(Of RadioButton)(form, "radioButtonChan2").Checked)

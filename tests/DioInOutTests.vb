@@ -7,16 +7,9 @@ Public Class DioInOutTests
         Return l.ImageList.Images.Keys(l.ImageIndex)
     End Function
 
-    Private Shared Function Registered(boards As String) As FormDIO
-        Setting("BOARDS", boards)
-        Dim form = Start(New FormDIO())
-        Ctl(Of Button)(form, "btnRegister").PerformClick()
-        Return form
-    End Function
-
     <Fact>
     Public Sub AnOutputBitSetsItsLineAndLightsItsLed()
-        Using form = Registered("PCI215")
+        Using form = Registered(Of FormDIO)("PCI215")
             Ctl(Of RadioButton)(form, "OptOut0").Checked = True
             Ctl(Of CheckBox)(form, "CB03").Checked = True
             Dim data As Integer
@@ -30,7 +23,7 @@ Public Class DioInOutTests
 
     <Fact>
     Public Sub APci263DrivesPortsAAndBAsOutputs()
-        Using form = Registered("PCI263")
+        Using form = Registered(Of FormDIO)("PCI263")
             Assert.True(Ctl(Of RadioButton)(form, "OptOut1").Checked)
             Ctl(Of CheckBox)(form, "CB03").Checked = True
             Ctl(Of CheckBox)(form, "CB12").Checked = True
@@ -44,7 +37,7 @@ Public Class DioInOutTests
     <Fact>
     Public Sub AnInputGroupShowsTheExternalPatternAndLocksItsBoxes()
         Setting("INPUTS", "0=0xA500")
-        Using form = Registered("PCI215")
+        Using form = Registered(Of FormDIO)("PCI215")
             Ctl(Of RadioButton)(form, "OptIn1").Checked = True
             Pump(400)
             Dim leds = Enumerable.Range(8, 8).Select(Function(b) Led(form, b) = "LED_ON.png")
@@ -56,7 +49,7 @@ Public Class DioInOutTests
 
     <Fact>
     Public Sub EachChipTabKeepsItsOwnSettings()
-        Using form = Registered("PCI215")
+        Using form = Registered(Of FormDIO)("PCI215")
             Dim tabs = Ctl(Of TabControl)(form, "SSTabPPISelect")
             Assert.Equal(2, tabs.TabPages.Count)
             Ctl(Of RadioButton)(form, "OptOut0").Checked = True

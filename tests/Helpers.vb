@@ -20,6 +20,14 @@ Public Module Helpers
         Return form
     End Function
 
+    ''' <summary>Starts the form on these boards and claims the first listed, as the Use button does.</summary>
+    Public Function Registered(Of T As {Form, New})(boards As String) As T
+        Setting("BOARDS", boards)
+        Dim form = Start(New T())
+        Ctl(Of Button)(form, "btnRegister").PerformClick()
+        Return form
+    End Function
+
     ''' <summary>Runs the message loop, so timers tick and the stand-in's callbacks reach the form.</summary>
     Public Sub Pump(ms As Integer)
         Dim until As Date = Date.Now.AddMilliseconds(ms)

@@ -1,20 +1,13 @@
 Imports TC_PWM
 
 Public Class PwmTests
-    Private Shared Function Registered(boards As String) As FormPWM
-        Setting("BOARDS", boards)
-        Dim form = Start(New FormPWM())
-        Ctl(Of Button)(form, "btnRegister").PerformClick()
-        Return form
-    End Function
-
     Private Shared Function Handle(form As FormPWM) As String
         Return CShort(Member(form, "G_CardHandle")).ToString()
     End Function
 
     <Fact>
     Public Sub ThePinLabelFollowsChipAndCounter()
-        Using form = Registered("PCI215")
+        Using form = Registered(Of FormPWM)("PCI215")
             Dim label = Ctl(Of Label)(form, "LabelOutput")
             Assert.Equal({"Z1", "Z2"}, Ctl(Of ComboBox)(form, "comboChip").Items.Cast(Of String))
             Assert.Equal("The output will be on PIN 15", label.Text)
@@ -22,14 +15,14 @@ Public Class PwmTests
             Choose(Ctl(Of ComboBox)(form, "comboChan"), 2)
             Assert.Equal("The output will be on PIN 20", label.Text)
         End Using
-        Using form = Registered("PCI230")
+        Using form = Registered(Of FormPWM)("PCI230")
             Dim label = Ctl(Of Label)(form, "LabelOutput")
             Assert.Equal("The output will be on PIN 21", label.Text)
             Choose(Ctl(Of ComboBox)(form, "comboChan"), 0)
             Assert.Equal(Color.Red, label.ForeColor)
             Assert.StartsWith("Counter need to be set", label.Text)
         End Using
-        Using form = Registered("PCIe236")
+        Using form = Registered(Of FormPWM)("PCIe236")
             Choose(Ctl(Of ComboBox)(form, "comboChan"), 1)
             Assert.Equal("The output will be on PIN 30", Ctl(Of Label)(form, "LabelOutput").Text)
         End Using
@@ -37,7 +30,7 @@ Public Class PwmTests
 
     <Fact>
     Public Sub TheTrainFollowsStartSlidersPauseAndStop()
-        Using form = Registered("PCIe236")
+        Using form = Registered(Of FormPWM)("PCIe236")
             Choose(Ctl(Of ComboBox)(form, "comboChan"), 1)
             Ctl(Of TrackBar)(form, "TrackBarMS").Value = 100
             Dim h = Handle(form)
@@ -66,7 +59,7 @@ Public Class PwmTests
 
     <Fact>
     Public Sub ClosingFreesTheTrainAndTheBoard()
-        Dim form = Registered("PCI215"), h = Handle(form)
+        Dim form = Registered(Of FormPWM)("PCI215"), h = Handle(form)
         Dim train = Traced(Sub() Ctl(Of Button)(form, "BtnStart").PerformClick())(0).Split("="c)(1).Trim()
         Dim trace = Traced(Sub() Ctl(Of Button)(form, "BtnQuit").PerformClick())
         Assert.Equal({$"TCfreePWMTrain({h}, {train}) = 0", $"FreeBoard({h}) = 0"}, trace)

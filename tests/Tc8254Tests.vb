@@ -2,21 +2,15 @@ Imports Norrabex.DIO_TC
 Imports TC_8254TIMER
 
 Public Class Tc8254Tests
-    Private Shared Function Registered(boards As String, Optional ByRef trace As String() = Nothing) As Form8254
-        Setting("BOARDS", boards)
-        Dim form = Start(New Form8254())
-        trace = Traced(Sub() Ctl(Of Button)(form, "BtnRegister").PerformClick())
-        Return form
-    End Function
-
     Private Shared Function Handle(form As Form8254) As Short
         Return CShort(Member(form, "G_SelectedCardHandle"))
     End Function
 
     <Fact>
     Public Sub RegisteringListsTheCounterChipsAndLoadsEveryChannel()
-        Dim trace As String() = Nothing
-        Using form = Registered("PCI215", trace)
+        Dim form As Form8254 = Nothing
+        Dim trace = Traced(Sub() form = Registered(Of Form8254)("PCI215"))
+        Using form
             Dim chips = Ctl(Of ComboBox)(form, "ComboChip")
             Assert.Equal({"Z1", "Z2"}, chips.Items.Cast(Of String))
             For Each chip In {16, 20}
@@ -33,7 +27,7 @@ Public Class Tc8254Tests
 
     <Fact>
     Public Sub ACardWithNoPinChoicesRegistersAndSwitchesChips()
-        Using form = Registered("PC212E")
+        Using form = Registered(Of Form8254)("PC212E")
             Dim chips = Ctl(Of ComboBox)(form, "ComboChip")
             Assert.Equal({"Z1", "Z2"}, chips.Items.Cast(Of String))
             chips.SelectedIndex = 1
@@ -44,7 +38,7 @@ Public Class Tc8254Tests
 
     <Fact>
     Public Sub AWrittenCountComesBackIntoItsLabel()
-        Using form = Registered("PCI215")
+        Using form = Registered(Of Form8254)("PCI215")
             Dim count As Integer
             Ctl(Of TextBox)(form, "Edit1").Text = "FF"
             Ctl(Of Button)(form, "BtnWC1").PerformClick()
@@ -62,7 +56,7 @@ Public Class Tc8254Tests
 
     <Fact>
     Public Sub ModeChangesMoveTheOutAndNullCountLeds()
-        Using form = Registered("PCI215")
+        Using form = Registered(Of Form8254)("PCI215")
             Dim out = Ctl(Of Label)(form, "LabOut0"), null = Ctl(Of Label)(form, "LabNull0")
             Ctl(Of TextBox)(form, "Edit0").Text = "10"
             Ctl(Of Button)(form, "BtnWC0").PerformClick()
@@ -80,7 +74,7 @@ Public Class Tc8254Tests
 
     <Fact>
     Public Sub EachChipKeepsItsSettings()
-        Using form = Registered("PCI215")
+        Using form = Registered(Of Form8254)("PCI215")
             Dim chips = Ctl(Of ComboBox)(form, "ComboChip"), mode = Ctl(Of ComboBox)(form, "ComboMode2")
             Choose(mode, 5)
             Ctl(Of TextBox)(form, "Edit2").Text = "1234"
@@ -95,7 +89,7 @@ Public Class Tc8254Tests
 
     <Fact>
     Public Sub CountBoxesTakeOnlyFourHexDigits()
-        Using form = Registered("PCI215")
+        Using form = Registered(Of Form8254)("PCI215")
             Dim edit = Ctl(Of TextBox)(form, "Edit0")
             For Each key In "0aF" & ChrW(Keys.Back)
                 Dim e As New KeyPressEventArgs(key)
@@ -114,7 +108,7 @@ Public Class Tc8254Tests
 
     <Fact>
     Public Sub AnOutputPinIsRoutedOnAPcie236()
-        Using form = Registered("PCIe236")
+        Using form = Registered(Of Form8254)("PCIe236")
             Dim trace = Traced(Sub() Choose(Ctl(Of ComboBox)(form, "ComboPins0"), 1))
             Dim h = Handle(form)
             Assert.Equal({$"DIOsetOutputConfig({h}, 16, 8, 0, 0) = 0", $"DIOsetOutputConfig({h}, 0, 4, 0, 0) = 0",

@@ -3,9 +3,7 @@ Imports TC_COUNT
 
 Public Class TcCountTests
     Private Shared Function Started(clock As Integer) As FormTCCount
-        Setting("BOARDS", "PCI215")
-        Dim form = Start(New FormTCCount())
-        Ctl(Of Button)(form, "btnRegister").PerformClick()
+        Dim form = Registered(Of FormTCCount)("PCI215")
         Ctl(Of ComboBox)(form, "comboClock").SelectedIndex = clock
         Ctl(Of Button)(form, "BtnStart").PerformClick()
         Return form
@@ -65,9 +63,7 @@ Public Class TcCountTests
 
     <Fact>
     Public Sub ARefusedStartShowsTheErrorAndStaysEnabled()
-        Setting("BOARDS", "PCI215")
-        Using form = Start(New FormTCCount())
-            Ctl(Of Button)(form, "btnRegister").PerformClick()
+        Using form = Registered(Of FormTCCount)("PCI215")
             ' Another event counter already holds Z1 counter 0.
             Dim other = DIO_TC.TCsetEventCounter(CShort(Member(form, "G_CardHandle")), 16, 0, 5)
             Dim text = MessageOf(Sub() Ctl(Of Button)(form, "BtnStart").PerformClick())
