@@ -61,11 +61,11 @@ namespace Norrabex.ADIO32
         // READ/WRITE PERMISSIONS
         // ==========================================
 
-        public const uint METHOD_BUFFERED = 0;
         /// <summary>
         /// Transfer methods from the standard Windows CTL_CODE layout. They occupy the low two bits
         /// of an IOCTL code.
         /// </summary>
+        public const uint METHOD_BUFFERED = 0;
         public const uint METHOD_IN_DIRECT = 1;
         public const uint METHOD_OUT_DIRECT = 2;
         public const uint METHOD_NEITHER = 3;

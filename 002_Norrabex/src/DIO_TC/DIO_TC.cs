@@ -2,6 +2,7 @@ using System;
 using System.Text;
 using System.Linq;
 using System.Runtime.InteropServices;
+using Norrabex.ADIO32;
 
 namespace Norrabex.DIO_TC
 {
@@ -20,9 +21,9 @@ namespace Norrabex.DIO_TC
         public const short DIO_TC_VERSION_MINOR = 13;
         /// <summary>
         /// Major version in the high byte and minor in the low byte: (6 &lt;&lt; 8) + 13 = 1549 =
-        /// 0x060D. Keep it in step with the two constants above.
+        /// 0x060D.
         /// </summary>
-        public const short DIO_TC_VERSION = ((6 << 8) + 13);
+        public const short DIO_TC_VERSION = ((DIO_TC_VERSION_MAJOR << 8) + DIO_TC_VERSION_MINOR);
         /// <summary>
         /// Returns the version this wrapper was built against, without calling the native DLL;
         /// compare it with DIO_TC_dllVersion to find a mismatch.
@@ -1069,34 +1070,34 @@ namespace Norrabex.DIO_TC
                 case OK:
                     rstr = "Error code 0: OK!";
                     break;
-                case (short)ERRSUPPORT:
+                case ERRSUPPORT:
                     rstr = "Error code -1: Board/feature not supported";
                     break;
-                case (short)ERRBASE:
+                case ERRBASE:
                     rstr = "Error Code -2: Address already registered";
                     break;
-                case (short)ERRIRQ:
+                case ERRIRQ:
                     rstr = "Error Code -3: IRQ level already registered";
                     break;
-                case (short)ERRHANDLE:
+                case ERRHANDLE:
                     rstr = "Error Code -4: Board/resource not registered";
                     break;
-                case (short)ERRCHAN:
+                case ERRCHAN:
                     rstr = "Error Code -5: Invalid channel";
                     break;
-                case (short)ERRDATA:
+                case ERRDATA:
                     rstr = "Error Code -6: Invalid data";
                     break;
-                case (short)ERRRANGE:
+                case ERRRANGE:
                     rstr = "Error Code -7: Out of range";
                     break;
-                case (short)ERRMEMORY:
+                case ERRMEMORY:
                     rstr = "Error Code -8: Insufficient memory";
                     break;
-                case (short)ERRBUFFER:
+                case ERRBUFFER:
                     rstr = "Error Code -9: Buffer not registered";
                     break;
-                case (short)ERRPC226:
+                case ERRPC226:
                     rstr = "Error Code = -10: PC226E not found";
                     break;
                 default:
@@ -1188,30 +1189,30 @@ namespace Norrabex.DIO_TC
                 /* find the card name from the board type */
                 switch (Board.boardtype)
                 {
-                    case 0: Board.cardName = "PC218E"; break;
-                    case 1: Board.cardName = "PC212E"; break;
-                    case 2: Board.cardName = "PC215E"; break;
-                    case 3: Board.cardName = "PC214E"; break;
-                    case 4: Board.cardName = "PC272E"; break;
-                    case 5: Board.cardName = "PC36AT"; break;
-                    case 6: Board.cardName = "PC263"; break;
-                    case 7: Board.cardName = "PC24E/PC25E"; break;
-                    case 8: Board.cardName = "PC27E"; break;
-                    case 9: Board.cardName = "PC30AT"; break;
-                    case 10: Board.cardName = "PC26AT"; break;
-                    case 11: Board.cardName = "PCI230"; break;
-                    case 12: Board.cardName = "PCI260"; break;
-                    case 13: Board.cardName = "PCI224"; break;
-                    case 14: Board.cardName = "PCI234"; break;
-                    case 15: Board.cardName = "PCI236"; break;
-                    case 16: Board.cardName = "PCI215"; break;
-                    case 17: Board.cardName = "PCI272"; break;
-                    case 18: Board.cardName = "PCI263"; break;
-                    case 19: Board.cardName = "USB215"; break;
-                    case 20: Board.cardName = "PCIe236"; break;
-                    case 21: Board.cardName = "PCIe215"; break;
-                    case 22: Board.cardName = "PCIe272"; break;
-                    case 23: Board.cardName = "PCIe296"; break;
+                    case ADIO_IOCTL.DIO_PC218E: Board.cardName = "PC218E"; break;
+                    case ADIO_IOCTL.DIO_PC212E: Board.cardName = "PC212E"; break;
+                    case ADIO_IOCTL.DIO_PC215E: Board.cardName = "PC215E"; break;
+                    case ADIO_IOCTL.DIO_PC214E: Board.cardName = "PC214E"; break;
+                    case ADIO_IOCTL.DIO_PC272E: Board.cardName = "PC272E"; break;
+                    case ADIO_IOCTL.DIO_PC36AT: Board.cardName = "PC36AT"; break;
+                    case ADIO_IOCTL.DIO_PC263: Board.cardName = "PC263"; break;
+                    case ADIO_IOCTL.DIO_PC24E: Board.cardName = "PC24E/PC25E"; break;
+                    case ADIO_IOCTL.DIO_PC27E: Board.cardName = "PC27E"; break;
+                    case ADIO_IOCTL.DIO_PC30AT: Board.cardName = "PC30AT"; break;
+                    case ADIO_IOCTL.DIO_PC26AT: Board.cardName = "PC26AT"; break;
+                    case ADIO_IOCTL.DIO_PCI230: Board.cardName = "PCI230"; break;
+                    case ADIO_IOCTL.DIO_PCI260: Board.cardName = "PCI260"; break;
+                    case ADIO_IOCTL.DIO_PCI224: Board.cardName = "PCI224"; break;
+                    case ADIO_IOCTL.DIO_PCI234: Board.cardName = "PCI234"; break;
+                    case ADIO_IOCTL.DIO_PCI236: Board.cardName = "PCI236"; break;
+                    case ADIO_IOCTL.DIO_PCI215: Board.cardName = "PCI215"; break;
+                    case ADIO_IOCTL.DIO_PCI272: Board.cardName = "PCI272"; break;
+                    case ADIO_IOCTL.DIO_PCI263: Board.cardName = "PCI263"; break;
+                    case ADIO_IOCTL.DIO_USB215: Board.cardName = "USB215"; break;
+                    case ADIO_IOCTL.DIO_PCIE236: Board.cardName = "PCIe236"; break;
+                    case ADIO_IOCTL.DIO_PCIE215: Board.cardName = "PCIe215"; break;
+                    case ADIO_IOCTL.DIO_PCIE272: Board.cardName = "PCIe272"; break;
+                    case ADIO_IOCTL.DIO_PCIE296: Board.cardName = "PCIe296"; break;
 
                     // An unknown board type falls back to the model number, e.g. model 230 with an
                     // unlisted type gives "Model230".
@@ -1264,7 +1265,7 @@ namespace Norrabex.DIO_TC
             // setting that this method changes only for the duration of one registration.
             save = DIO_TC_GetResetOnRegister();
             // Registration is forced not to reset so that merely reading details leaves the card's
-            // outputs and counters as they are; the caller's setting is restored at 1148 on every
+            // outputs and counters as they are; the caller's setting is restored below on every
             // path.
             DIO_TC_SetResetOnRegister(0);   /* by default, don't reset! */
             hBoard = registerBoardEx(cardNo);
