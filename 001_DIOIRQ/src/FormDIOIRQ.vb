@@ -43,11 +43,9 @@ Public Class FormDIOIRQ
     ''' <param name="Cardtypes"></param>
     ''' <remarks></remarks>
     Public Sub SetBoardList(Cardtypes() As Int16)
-        Dim listlength, cardtypelength As Integer
-        Dim curBoardtype As Int16
-        Dim message As String
+        Dim cardtypelength As Integer
         Dim index As Int16
-        Dim agbasi As Norrabex.DIO_TC.DIO_TC.Board_Details_T
+        Dim boardDetails As Norrabex.DIO_TC.DIO_TC.Board_Details_T
         Dim count As Int16
         Dim card As cardDetails
         Dim i As Integer
@@ -59,20 +57,19 @@ Public Class FormDIOIRQ
         count = 0
 
         index = 0
-        agbasi = New Norrabex.DIO_TC.DIO_TC.Board_Details_T
-        curBoardtype = 0
+        boardDetails = New Norrabex.DIO_TC.DIO_TC.Board_Details_T
         ' Probe every board index from 0 to 255. A nonzero result means no usable board at that
         ' index, and it is skipped.
         For index = 0 To 255 Step 1
-            result = Norrabex.DIO_TC.DIO_TC.GetBoardDetailsEx(index, agbasi)
+            result = Norrabex.DIO_TC.DIO_TC.GetBoardDetailsEx(index, boardDetails)
             If result = 0 Then
                 i = 0
                 For i = 0 To cardtypelength - 1 Step 1
-                    If Norrabex.DIO_TC.DIO_TC.BoardTypeMatchesModel(agbasi.boardtype, Cardtypes(i)) = 1 Then
+                    If Norrabex.DIO_TC.DIO_TC.BoardTypeMatchesModel(boardDetails.boardtype, Cardtypes(i)) = 1 Then
                         card = New cardDetails
-                        card.Details = agbasi
+                        card.Details = boardDetails
                         cards.Add(card)
-                        ComboModel.Items.Add(agbasi.cardDesc)
+                        ComboModel.Items.Add(boardDetails.cardDesc)
                         count = count + 1
                         ' A board is added once even if it matches several listed types. This
                         ' keeps cards and ComboModel.Items in step, so SelectedIndex indexes
@@ -112,7 +109,7 @@ Public Class FormDIOIRQ
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FormDIOIRQ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim supportedCards(6) As Short
 
@@ -120,13 +117,13 @@ Public Class FormDIOIRQ
         cards = New ArrayList()
 
 
-        supportedCards(0) = 212
-        supportedCards(1) = 214
-        supportedCards(2) = 215
-        supportedCards(3) = 30
-        supportedCards(4) = 230
-        supportedCards(5) = 3236
-        supportedCards(6) = 296
+        supportedCards(0) = Norrabex.DIO_TC.DIO_TC.PC212E
+        supportedCards(1) = Norrabex.DIO_TC.DIO_TC.PC214E
+        supportedCards(2) = Norrabex.DIO_TC.DIO_TC.PC215E
+        supportedCards(3) = Norrabex.DIO_TC.DIO_TC.PC30AT
+        supportedCards(4) = Norrabex.DIO_TC.DIO_TC.PCI230
+        supportedCards(5) = Norrabex.DIO_TC.DIO_TC.PCIE236alt
+        supportedCards(6) = Norrabex.DIO_TC.DIO_TC.PCIE296
 
         SetBoardList(supportedCards)
 
@@ -151,10 +148,6 @@ Public Class FormDIOIRQ
         Leds(13) = LED13
         Leds(14) = LED14
         Leds(15) = LED15
-
-        InTimerEvent = False
-
-        InTimerEvent = False
 
         Timer1.Enabled = False
         InTimerEvent = False
@@ -201,7 +194,7 @@ Public Class FormDIOIRQ
         ProcessReadData(0)
     End Sub
 
-    Private Sub Form1_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub FormDIOIRQ_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ReleaseCardandResources()
         cards.Clear()
     End Sub
@@ -228,29 +221,29 @@ Public Class FormDIOIRQ
         BWChannel = -1
         thiscard = Details.model
         Select Case thiscard
-            Case 212, 215, 36, 296
-                PpiChip = 0
-                TcWriteChip = 16
+            Case Norrabex.DIO_TC.DIO_TC.PC212E, Norrabex.DIO_TC.DIO_TC.PC215E, Norrabex.DIO_TC.DIO_TC.PCIE236, Norrabex.DIO_TC.DIO_TC.PCIE296
+                PpiChip = Norrabex.DIO_TC.DIO_TC.X1
+                TcWriteChip = Norrabex.DIO_TC.DIO_TC.Z1
                 channel = 1
-                TcReadChip = 20
+                TcReadChip = Norrabex.DIO_TC.DIO_TC.Z2
                 BWChannel = 1
                 UseTimer = False
-            Case 214
-                PpiChip = 0
-                TcWriteChip = 16
+            Case Norrabex.DIO_TC.DIO_TC.PC214E
+                PpiChip = Norrabex.DIO_TC.DIO_TC.X1
+                TcWriteChip = Norrabex.DIO_TC.DIO_TC.Z1
                 channel = 1
                 UseTimer = True
-            Case 30
+            Case Norrabex.DIO_TC.DIO_TC.PC30AT
                 CardLabel.Text = "PC30AT" + Environment.NewLine + "(J11/J12 at A, J16=OUT0, J21/J22 at IRQ)"
                 CardLabel.Visible = True
-                PpiChip = 8
-                TcWriteChip = 4
+                PpiChip = Norrabex.DIO_TC.DIO_TC.Y1
+                TcWriteChip = Norrabex.DIO_TC.DIO_TC.X2
                 channel = 0
                 UseTimer = True
                     
-            Case 230
-                PpiChip = 0
-                TcWriteChip = 20
+            Case Norrabex.DIO_TC.DIO_TC.PCI230
+                PpiChip = Norrabex.DIO_TC.DIO_TC.X1
+                TcWriteChip = Norrabex.DIO_TC.DIO_TC.Z2
                 channel = 1
 
                 UseTimer = True
@@ -437,7 +430,7 @@ Public Class FormDIOIRQ
 
             G_hTCINTWrite = Norrabex.DIO_TC.DIO_TC.TCsetBufferUserInterrupt(G_CardHandle, cbProcWrite,
                                                                             New IntPtr(CInt(G_CardHandle)), TCWritechip, 16,
-                                                                            0, 34, G_PpiChip,
+                                                                            0, Norrabex.DIO_TC.DIO_TC.ISR_WRITE_PPIABC, G_PpiChip,
                                                                             0, 0, 0)
             If (G_hTCINTWrite < 0) Then
                 message = "Error setting up first IRQ " + Norrabex.DIO_TC.DIO_TC.GetErrorMessage(G_hTCINTWrite)
@@ -451,7 +444,7 @@ Public Class FormDIOIRQ
             Else
                 'Then set an IRQ to read the data back
                 G_hTCINTRead = Norrabex.DIO_TC.DIO_TC.TCsetUserInterrupt(G_CardHandle, cbProcRead, New IntPtr(CInt(G_CardHandle)), TCReadchip,
-                                                                         5, G_PpiChip, 0, 0, 0)
+                                                                         Norrabex.DIO_TC.DIO_TC.ISR_READ_PPIABC, G_PpiChip, 0, 0, 0)
                 If (G_hTCINTRead < 0) Then
                     message = "Error setting up second IRQ " + Norrabex.DIO_TC.DIO_TC.GetErrorMessage(G_hTCINTRead)
                     MessageBox.Show(message, "DIO_TC DLL Error", MessageBoxButtons.OKCancel, MessageBoxIcon.Information)
@@ -575,7 +568,7 @@ Public Class FormDIOIRQ
             'First allocate an IRQ for the write to DIO to achieve bus bandwidth counter 
 
             G_hTCINTWrite = Norrabex.DIO_TC.DIO_TC.TCsetNCBufferUserInterrupt(G_CardHandle, TCWritechip, 16,
-                                                                            0, 34, G_PpiChip,
+                                                                            0, Norrabex.DIO_TC.DIO_TC.ISR_WRITE_PPIABC, G_PpiChip,
                                                                             0, 0, 0)
             If (G_hTCINTWrite < 0) Then
                 message = "Error setting up first IRQ " + Norrabex.DIO_TC.DIO_TC.GetErrorMessage(G_hTCINTWrite)
@@ -594,7 +587,7 @@ Public Class FormDIOIRQ
             Else
                 'Then set an IRQ to read the data back
                 G_hTCINTRead = Norrabex.DIO_TC.DIO_TC.TCsetNCBufferUserInterrupt(G_CardHandle, TCReadchip, 1,
-                                                                         1, 5, G_PpiChip,
+                                                                         1, Norrabex.DIO_TC.DIO_TC.ISR_READ_PPIABC, G_PpiChip,
                                                                          0, 0, 0)
                 If (G_hTCINTRead < 0) Then
                     message = "Error setting up second IRQ " + Norrabex.DIO_TC.DIO_TC.GetErrorMessage(G_hTCINTRead)
