@@ -185,20 +185,20 @@ Public Class Form8254
         cards = New ArrayList
         G_SelectedCardHandle = -1
 
-        CardType(0) = 212
-        CardType(1) = 214
-        CardType(2) = 215
-        CardType(3) = 218
-        CardType(4) = 24
-        CardType(5) = 26
-        CardType(6) = 27
-        CardType(7) = 30
-        CardType(8) = 224
-        CardType(9) = 230
-        CardType(10) = 234
-        CardType(11) = 260
-        CardType(12) = 3236
-        CardType(13) = 296
+        CardType(0) = DIO_TC.PC212E
+        CardType(1) = DIO_TC.PC214E
+        CardType(2) = DIO_TC.PC215E
+        CardType(3) = DIO_TC.PC218E
+        CardType(4) = DIO_TC.PC24E
+        CardType(5) = DIO_TC.PC26AT
+        CardType(6) = DIO_TC.PC27E
+        CardType(7) = DIO_TC.PC30AT
+        CardType(8) = DIO_TC.PCI224
+        CardType(9) = DIO_TC.PCI230
+        CardType(10) = DIO_TC.PCI234
+        CardType(11) = DIO_TC.PCI260
+        CardType(12) = DIO_TC.PCIE236alt
+        CardType(13) = DIO_TC.PCIE296
 
 
         AllGroups(0) = "X1"
@@ -319,11 +319,11 @@ Public Class Form8254
 
         ' Only item texts change for these models, and the index passed to TCsetGate is the same.
         ' The combos are shared by all chips, so the new texts apply to every group.
-        If card = 230 Then
+        If card = DIO_TC.PCI230 Then
             ComboGate0.Items(2) = "GAT0 (PPIXC0)"
             ComboGate1.Items(2) = "GAT1 (PPIXC1)"
             ComboGate2.Items(2) = "GAT2 (PPIXC2)"
-        ElseIf card = 260 Then
+        ElseIf card = DIO_TC.PCI260 Then
             If Details.hwVersion > 0 Then
                 ComboGate0.Items(2) = "GAT0 (EXTTRIG)"
                 ComboGate1.Items(2) = "GAT1 (EXTTRIG)"
@@ -352,10 +352,6 @@ Public Class Form8254
                 ComboGate0.Items(7) = "OUT (n-2)"
                 ComboGate1.Items(7) = "OUT (n-2)"
                 ComboGate2.Items(7) = "OUT (n-2)"
-            End If
-        End If
-        If card = 230 Or card = 260 Then
-            If Details.hwVersion > 0 Then
             End If
         End If
 
@@ -389,7 +385,7 @@ Public Class Form8254
 
         Select Case card
 
-            Case 215
+            Case DIO_TC.PCI215
                 G_OutputPinInfo(4, 0).NumPins = 1
                 G_OutputPinInfo(4, 0).Name1 = "Z1OUT0(Pin15)"
                 G_OutputPinInfo(4, 1).NumPins = 1
@@ -403,97 +399,97 @@ Public Class Form8254
                 G_OutputPinInfo(5, 2).NumPins = 1
                 G_OutputPinInfo(5, 2).Name1 = "Z2OUT2(Pin20)"
 
-            Case 36
+            Case DIO_TC.PCIE236
                 G_OutputPinInfo(4, 0).NumPins = 3
                 G_OutputPinInfo(4, 0).Name1 = "OFF"
                 G_OutputPinInfo(4, 0).Name2 = "Pin29"
                 G_OutputPinInfo(4, 0).Name3 = "X1A4(Pin8)"
-                G_OutputPinInfo(4, 0).Chip1 = 16
-                G_OutputPinInfo(4, 0).Chip2 = 0
-                G_OutputPinInfo(4, 0).Signal1 = 8
-                G_OutputPinInfo(4, 0).Signal2 = 4
+                G_OutputPinInfo(4, 0).Chip1 = DIO_TC.Z1
+                G_OutputPinInfo(4, 0).Chip2 = DIO_TC.X1
+                G_OutputPinInfo(4, 0).Signal1 = DIO_TC.SIG_TC_OUT0
+                G_OutputPinInfo(4, 0).Signal2 = DIO_TC.SIG_PPI_A4
 
                 G_OutputPinInfo(4, 1).NumPins = 3
                 G_OutputPinInfo(4, 1).Name1 = "OFF"
                 G_OutputPinInfo(4, 1).Name2 = "Pin30"
                 G_OutputPinInfo(4, 1).Name3 = "X1C7(Pin27)"
-                G_OutputPinInfo(4, 1).Chip1 = 16
-                G_OutputPinInfo(4, 1).Chip2 = 0
-                G_OutputPinInfo(4, 1).Signal1 = 9
-                G_OutputPinInfo(4, 1).Signal2 = 23
+                G_OutputPinInfo(4, 1).Chip1 = DIO_TC.Z1
+                G_OutputPinInfo(4, 1).Chip2 = DIO_TC.X1
+                G_OutputPinInfo(4, 1).Signal1 = DIO_TC.SIG_TC_OUT1
+                G_OutputPinInfo(4, 1).Signal2 = DIO_TC.SIG_PPI_C7
 
                 G_OutputPinInfo(4, 2).NumPins = 3
                 G_OutputPinInfo(4, 2).Name1 = "OFF"
                 G_OutputPinInfo(4, 2).Name2 = "Pin32"
                 G_OutputPinInfo(4, 2).Name3 = "X1C4(Pin24)"
-                G_OutputPinInfo(4, 2).Chip1 = 16
-                G_OutputPinInfo(4, 2).Chip2 = 0
+                G_OutputPinInfo(4, 2).Chip1 = DIO_TC.Z1
+                G_OutputPinInfo(4, 2).Chip2 = DIO_TC.X1
 
-                G_OutputPinInfo(4, 2).Signal1 = 10
-                G_OutputPinInfo(4, 2).Signal2 = 20
+                G_OutputPinInfo(4, 2).Signal1 = DIO_TC.SIG_TC_OUT2
+                G_OutputPinInfo(4, 2).Signal2 = DIO_TC.SIG_PPI_C4
 
                 G_OutputPinInfo(5, 0).NumPins = 3
                 G_OutputPinInfo(5, 0).Name1 = "OFF"
                 G_OutputPinInfo(5, 0).Name2 = "Pin33"
                 G_OutputPinInfo(5, 0).Name3 = "X1C0(Pin23)"
-                G_OutputPinInfo(5, 0).Chip1 = 20
-                G_OutputPinInfo(5, 0).Chip2 = 0
-                G_OutputPinInfo(5, 0).Signal1 = 8
-                G_OutputPinInfo(5, 0).Signal2 = 16
+                G_OutputPinInfo(5, 0).Chip1 = DIO_TC.Z2
+                G_OutputPinInfo(5, 0).Chip2 = DIO_TC.X1
+                G_OutputPinInfo(5, 0).Signal1 = DIO_TC.SIG_TC_OUT0
+                G_OutputPinInfo(5, 0).Signal2 = DIO_TC.SIG_PPI_C0
                 G_OutputPinInfo(5, 1).NumPins = 3
                 G_OutputPinInfo(5, 1).Name1 = "OFF"
                 G_OutputPinInfo(5, 1).Name2 = "Pin34"
                 G_OutputPinInfo(5, 1).Name3 = "X1B4(Pin16)"
-                G_OutputPinInfo(5, 1).Chip1 = 20
-                G_OutputPinInfo(5, 1).Chip2 = 0
-                G_OutputPinInfo(5, 1).Signal1 = 9
-                G_OutputPinInfo(5, 1).Signal2 = 12
+                G_OutputPinInfo(5, 1).Chip1 = DIO_TC.Z2
+                G_OutputPinInfo(5, 1).Chip2 = DIO_TC.X1
+                G_OutputPinInfo(5, 1).Signal1 = DIO_TC.SIG_TC_OUT1
+                G_OutputPinInfo(5, 1).Signal2 = DIO_TC.SIG_PPI_B4
                 G_OutputPinInfo(5, 2).NumPins = 3
                 G_OutputPinInfo(5, 2).Name1 = "OFF"
                 G_OutputPinInfo(5, 2).Name2 = "Pin35"
                 G_OutputPinInfo(5, 2).Name3 = "X1B1(Pin13)"
-                G_OutputPinInfo(5, 2).Chip1 = 20
-                G_OutputPinInfo(5, 2).Chip2 = 0
-                G_OutputPinInfo(5, 2).Signal1 = 10
-                G_OutputPinInfo(5, 2).Signal2 = 9
+                G_OutputPinInfo(5, 2).Chip1 = DIO_TC.Z2
+                G_OutputPinInfo(5, 2).Chip2 = DIO_TC.X1
+                G_OutputPinInfo(5, 2).Signal1 = DIO_TC.SIG_TC_OUT2
+                G_OutputPinInfo(5, 2).Signal2 = DIO_TC.SIG_PPI_B1
 
 
-            Case 296
+            Case DIO_TC.PCIE296
                 G_OutputPinInfo(4, 0).NumPins = 2
                 G_OutputPinInfo(4, 0).Name1 = "OFF"
                 G_OutputPinInfo(4, 0).Name2 = "Y2A4(Pin90)"
-                G_OutputPinInfo(4, 0).Chip1 = 12
-                G_OutputPinInfo(4, 0).Signal1 = 4
+                G_OutputPinInfo(4, 0).Chip1 = DIO_TC.Y2
+                G_OutputPinInfo(4, 0).Signal1 = DIO_TC.SIG_PPI_A4
 
                 G_OutputPinInfo(4, 1).NumPins = 2
                 G_OutputPinInfo(4, 1).Name1 = "OFF"
                 G_OutputPinInfo(4, 1).Name2 = "Y2C7(Pin52)"
-                G_OutputPinInfo(4, 1).Chip1 = 12
-                G_OutputPinInfo(4, 1).Signal1 = 23
+                G_OutputPinInfo(4, 1).Chip1 = DIO_TC.Y2
+                G_OutputPinInfo(4, 1).Signal1 = DIO_TC.SIG_PPI_C7
 
                 G_OutputPinInfo(4, 2).NumPins = 2
                 G_OutputPinInfo(4, 2).Name1 = "OFF"
                 G_OutputPinInfo(4, 2).Name2 = "Y2C4(Pin80)"
-                G_OutputPinInfo(4, 2).Chip1 = 12
-                G_OutputPinInfo(4, 2).Signal1 = 20
+                G_OutputPinInfo(4, 2).Chip1 = DIO_TC.Y2
+                G_OutputPinInfo(4, 2).Signal1 = DIO_TC.SIG_PPI_C4
 
                 G_OutputPinInfo(5, 0).NumPins = 2
                 G_OutputPinInfo(5, 0).Name1 = "OFF"
                 G_OutputPinInfo(5, 0).Name2 = "Y2C0(Pin66)"
-                G_OutputPinInfo(5, 0).Chip1 = 12
-                G_OutputPinInfo(5, 0).Signal1 = 16
+                G_OutputPinInfo(5, 0).Chip1 = DIO_TC.Y2
+                G_OutputPinInfo(5, 0).Signal1 = DIO_TC.SIG_PPI_C0
 
                 G_OutputPinInfo(5, 1).NumPins = 2
                 G_OutputPinInfo(5, 1).Name1 = "OFF"
                 G_OutputPinInfo(5, 1).Name2 = "Y2B4(Pin74)"
-                G_OutputPinInfo(5, 1).Chip1 = 12
-                G_OutputPinInfo(5, 1).Signal1 = 12
+                G_OutputPinInfo(5, 1).Chip1 = DIO_TC.Y2
+                G_OutputPinInfo(5, 1).Signal1 = DIO_TC.SIG_PPI_B4
 
                 G_OutputPinInfo(5, 2).NumPins = 2
                 G_OutputPinInfo(5, 2).Name1 = "OFF"
                 G_OutputPinInfo(5, 2).Name2 = "Y2B1(Pin58)"
-                G_OutputPinInfo(5, 2).Chip1 = 12
-                G_OutputPinInfo(5, 2).Signal1 = 9
+                G_OutputPinInfo(5, 2).Chip1 = DIO_TC.Y2
+                G_OutputPinInfo(5, 2).Signal1 = DIO_TC.SIG_PPI_B1
 
             Case Else
                 ' Clears all pin information, so every pin combo is hidden for models not listed
@@ -701,21 +697,21 @@ Public Class Form8254
     ''' </summary>
     Public Sub RestoreSettings()
 
-        ComboMode0.SelectedIndex = CType(G_SaveMode(G_Group, 0), Int16)
-        ComboMode1.SelectedIndex = CType(G_SaveMode(G_Group, 1), Int16)
-        ComboMode2.SelectedIndex = CType(G_SaveMode(G_Group, 2), Int16)
+        ComboMode0.SelectedIndex = G_SaveMode(G_Group, 0)
+        ComboMode1.SelectedIndex = G_SaveMode(G_Group, 1)
+        ComboMode2.SelectedIndex = G_SaveMode(G_Group, 2)
 
-        ComboClock0.SelectedIndex = CType(G_SaveClock(G_Group, 0), Int16)
-        ComboClock1.SelectedIndex = CType(G_SaveClock(G_Group, 1), Int16)
-        ComboClock2.SelectedIndex = CType(G_SaveClock(G_Group, 2), Int16)
+        ComboClock0.SelectedIndex = G_SaveClock(G_Group, 0)
+        ComboClock1.SelectedIndex = G_SaveClock(G_Group, 1)
+        ComboClock2.SelectedIndex = G_SaveClock(G_Group, 2)
 
-        ComboGate0.SelectedIndex = CType(G_SaveGate(G_Group, 0), Int16)
-        ComboGate1.SelectedIndex = CType(G_SaveGate(G_Group, 1), Int16)
-        ComboGate2.SelectedIndex = CType(G_SaveGate(G_Group, 2), Int16)
+        ComboGate0.SelectedIndex = G_SaveGate(G_Group, 0)
+        ComboGate1.SelectedIndex = G_SaveGate(G_Group, 1)
+        ComboGate2.SelectedIndex = G_SaveGate(G_Group, 2)
 
-        ComboPins0.SelectedIndex = CType(G_SavePins(G_Group, 0), Int16)
-        ComboPins1.SelectedIndex = CType(G_SavePins(G_Group, 1), Int16)
-        ComboPins2.SelectedIndex = CType(G_SavePins(G_Group, 2), Int16)
+        ComboPins0.SelectedIndex = G_SavePins(G_Group, 0)
+        ComboPins1.SelectedIndex = G_SavePins(G_Group, 1)
+        ComboPins2.SelectedIndex = G_SavePins(G_Group, 2)
 
         Edit0.Text = G_SaveCountStr(G_Group, 0)
         Edit1.Text = G_SaveCountStr(G_Group, 1)
@@ -737,7 +733,7 @@ Public Class Form8254
         ' SaveSettings must run while G_Group still names the old group, because it writes into
         ' that group's row of the save arrays.
         SaveSettings()
-        G_Group = CType(newgroup, Int16)
+        G_Group = newgroup
         G_Chip = CType(4 * G_Group, Int16)
         ' The pin items are rebuilt for the new group before RestoreSettings puts back the saved
         ' pin index.
@@ -916,9 +912,9 @@ Public Class Form8254
                 ' Group 4 maps channels 0..2 to 5..7 and group 5 maps them to 8..10; any other
                 ' group passes 0.
                 If G_Group = 4 Then
-                    TrigChnl = CType(5 + Chan, Int16)
+                    TrigChnl = CType(DIO_TC.OUTENH_Z1_OUT0 + Chan, Int16)
                 ElseIf G_Group = 5 Then
-                    TrigChnl = CType(8 + Chan, Int16)
+                    TrigChnl = CType(DIO_TC.OUTENH_Z2_OUT0 + Chan, Int16)
                 Else
                     TrigChnl = 0
                 End If
