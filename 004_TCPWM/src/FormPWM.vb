@@ -14,9 +14,6 @@ Partial Public Class FormPWM
         InitializeComponent()
     End Sub
 
-    Private Sub FormPWM_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-    End Sub
-
     Public Sub SetAllOutputsToDefaults()
 
         Dim chip As Int16
@@ -30,35 +27,35 @@ Partial Public Class FormPWM
         ' Models 36 and 296 return the selected counter's output routing to the default, a final
         ' argument of 0. Other models have nothing to reset.
         Select Case G_Details.model
-            Case 36
-                If chip = 16 Then
-                    If index = 0 Then DIOsetOutputConfig(G_CardHandle, 16, 8, 0, 0)
-                    If index = 1 Then DIOsetOutputConfig(G_CardHandle, 16, 9, 0, 0)
-                    If index = 2 Then DIOsetOutputConfig(G_CardHandle, 16, 10, 0, 0)
+            Case PCIE236
+                If chip = Z1 Then
+                    If index = 0 Then DIOsetOutputConfig(G_CardHandle, Z1, SIG_TC_OUT0, 0, 0)
+                    If index = 1 Then DIOsetOutputConfig(G_CardHandle, Z1, SIG_TC_OUT1, 0, 0)
+                    If index = 2 Then DIOsetOutputConfig(G_CardHandle, Z1, SIG_TC_OUT2, 0, 0)
                 End If
-                If chip = 20 Then
-                    If index = 0 Then DIOsetOutputConfig(G_CardHandle, 20, 8, 0, 0)
-                    If index = 1 Then DIOsetOutputConfig(G_CardHandle, 20, 9, 0, 0)
-                    If index = 2 Then DIOsetOutputConfig(G_CardHandle, 20, 10, 0, 0)
+                If chip = Z2 Then
+                    If index = 0 Then DIOsetOutputConfig(G_CardHandle, Z2, SIG_TC_OUT0, 0, 0)
+                    If index = 1 Then DIOsetOutputConfig(G_CardHandle, Z2, SIG_TC_OUT1, 0, 0)
+                    If index = 2 Then DIOsetOutputConfig(G_CardHandle, Z2, SIG_TC_OUT2, 0, 0)
                 End If
-            Case 296
+            Case PCIE296
                 ' Model 296 always uses group 12. The chip only picks which entries are reset, and
                 ' counter 0 needs two entries.
-                If chip = 16 Then
+                If chip = Z1 Then
                     If index = 0 Then
-                        DIOsetOutputConfig(G_CardHandle, 12, 4, 0, 0)
-                        DIOsetOutputConfig(G_CardHandle, 12, 3, 0, 0)
+                        DIOsetOutputConfig(G_CardHandle, Y2, SIG_PPI_A4, 0, 0)
+                        DIOsetOutputConfig(G_CardHandle, Y2, SIG_PPI_A3, 0, 0)
                     End If
-                    If index = 1 Then DIOsetOutputConfig(G_CardHandle, 12, 23, 0, 0)
-                    If index = 2 Then DIOsetOutputConfig(G_CardHandle, 12, 20, 0, 0)
+                    If index = 1 Then DIOsetOutputConfig(G_CardHandle, Y2, SIG_PPI_C7, 0, 0)
+                    If index = 2 Then DIOsetOutputConfig(G_CardHandle, Y2, SIG_PPI_C4, 0, 0)
                 End If
-                If chip = 20 Then
+                If chip = Z2 Then
                     If index = 0 Then
-                        DIOsetOutputConfig(G_CardHandle, 12, 16, 0, 0)
-                        DIOsetOutputConfig(G_CardHandle, 12, 15, 0, 0)
+                        DIOsetOutputConfig(G_CardHandle, Y2, SIG_PPI_C0, 0, 0)
+                        DIOsetOutputConfig(G_CardHandle, Y2, SIG_PPI_B7, 0, 0)
                     End If
-                    If index = 1 Then DIOsetOutputConfig(G_CardHandle, 12, 12, 0, 0)
-                    If index = 2 Then DIOsetOutputConfig(G_CardHandle, 12, 9, 0, 0)
+                    If index = 1 Then DIOsetOutputConfig(G_CardHandle, Y2, SIG_PPI_B4, 0, 0)
+                    If index = 2 Then DIOsetOutputConfig(G_CardHandle, Y2, SIG_PPI_B1, 0, 0)
                 End If
             Case Else
         End Select
@@ -79,19 +76,19 @@ Partial Public Class FormPWM
         LabelOutput.ForeColor = Color.Black
         Select Case G_Details.model
 
-            Case 215
-                If (chip = 16) Then
+            Case PCI215
+                If (chip = Z1) Then
                     If (index = 0) Then LabelOutput.Text = "The output will be on PIN 15"
                     If (index = 1) Then LabelOutput.Text = "The output will be on PIN 55"
                     If (index = 2) Then LabelOutput.Text = "The output will be on PIN 17"
                 End If
-                If (chip = 20) Then
+                If (chip = Z2) Then
                     If (index = 0) Then LabelOutput.Text = "The output will be on PIN 57"
                     If (index = 1) Then LabelOutput.Text = "The output will be on PIN 58"
                     If (index = 2) Then LabelOutput.Text = "The output will be on PIN 20"
                 End If
 
-            Case 230
+            Case PCI230
                 ' On models 230 and 260, only counter 2 gives an output here. Any other counter
                 ' gets a red warning.
                 If index <> 2 Then
@@ -101,7 +98,7 @@ Partial Public Class FormPWM
                     LabelOutput.Text = "The output will be on PIN 21"
                 End If
 
-            Case 260
+            Case PCI260
                 If index <> 2 Then
                     LabelOutput.ForeColor = Color.Red
                     LabelOutput.Text = "Counter need to be set to 'Counter 2 on a PCI260' "
@@ -110,26 +107,26 @@ Partial Public Class FormPWM
                     LabelOutput.Text = "The output will be on PIN 18"
                 End If
 
-            Case 36
+            Case PCIE236
 
-                If (chip = 16) Then
+                If (chip = Z1) Then
                     If (index = 0) Then LabelOutput.Text = "The output will be on PIN 29"
                     If (index = 1) Then LabelOutput.Text = "The output will be on PIN 30"
                     If (index = 2) Then LabelOutput.Text = "The output will be on PIN 32"
                 End If
-                If (chip = 20) Then
+                If (chip = Z2) Then
                     If (index = 0) Then LabelOutput.Text = "The output will be on PIN 33"
                     If (index = 1) Then LabelOutput.Text = "The output will be on PIN 34"
                     If (index = 2) Then LabelOutput.Text = "The output will be on PIN 35"
                 End If
 
-            Case 296
-                If (chip = 16) Then
+            Case PCIE296
+                If (chip = Z1) Then
                     If (index = 0) Then LabelOutput.Text = "The output will be on PIN 90"
                     If (index = 1) Then LabelOutput.Text = "The output will be on PIN 52"
                     If (index = 2) Then LabelOutput.Text = "The output will be on PIN 58"
                 End If
-                If (chip = 20) Then
+                If (chip = Z2) Then
                     If (index = 0) Then LabelOutput.Text = "The output will be on PIN 66"
                     If (index = 1) Then LabelOutput.Text = "The output will be on PIN 74"
                     If (index = 2) Then LabelOutput.Text = "The output will be on PIN 80"
@@ -164,7 +161,7 @@ Partial Public Class FormPWM
 
         G_CardHandle = -1
 
-        Dim Cardtypes() As Int16 = {212, 215, 218, 224, 230, 234, 260, 3236, 296}
+        Dim Cardtypes() As Int16 = {PC212E, PC215E, PC218E, PCI224, PCI230, PCI234, PCI260, PCIE236alt, PCIE296}
 
         AllGroups = New ArrayList
         AllGroups.Add("X1")
@@ -189,7 +186,7 @@ Partial Public Class FormPWM
     End Sub
 
     Public Sub SetBoardList(Cardtypes() As Int16)
-        Dim match, numCards, i As Int16, Details As Board_Details_T
+        Dim numCards, i As Int16, Details As Board_Details_T
 
         Dim cardCnt As Integer = Cardtypes.Length
 
@@ -207,8 +204,6 @@ Partial Public Class FormPWM
             ' comboModel are filled in the same order, so a combo index is also an index into
             ' cards.
             If GetBoardDetailsEx(i, Details) = 0 Then
-
-                match = 0
 
                 For c As Int32 = 0 To cardCnt - 1
 
@@ -327,8 +322,8 @@ Partial Public Class FormPWM
 
             comboChan.SelectedIndex = 0
 
-            ' Force gate to VCC so it always starts.
-            TCsetClock(G_CardHandle, result, 0, 1)
+            ' Counter 0 of that group is set to the 10 MHz clock and read back.
+            TCsetClock(G_CardHandle, result, 0, CLK_10MHZ)
 
             ' A result of -1 from TCgetClock hides the gate controls.
             If (TCgetClock(G_CardHandle, result, 0, outputclock) = -1) Then
@@ -336,12 +331,12 @@ Partial Public Class FormPWM
                 ComboGate.Visible = False
             End If
 
-            If (Details.model = 230) Then
+            If (Details.model = PCI230) Then
                 ' Only the caption changes. The gate sent to the driver is still the item index,
                 ' 2.
                 ComboGate.Items(2) = "GAT0 (PPIXC0)"
                 comboChan.SelectedIndex = 2
-            ElseIf (Details.model = 260) Then
+            ElseIf (Details.model = PCI260) Then
                 comboChan.SelectedIndex = 2
                 If Details.hwVersion > 0 Then
                     ComboGate.Items(2) = "GAT0 (EXTTRIG)"
@@ -376,7 +371,7 @@ Partial Public Class FormPWM
         Dim chip As Int16
         Dim index As Int16
 
-        Dim freq As Double, leftMS As Double, rightMS As Double
+        Dim logFreq As Double, dutyCycle As Double, trainFreq As Double
 
         Dim log10max As Double
         comboChip.Enabled = False
@@ -396,53 +391,53 @@ Partial Public Class FormPWM
         Select Case G_Details.model
 
 
-            Case 36
-                If chip = 16 Then
+            Case PCIE236
+                If chip = Z1 Then
                     If index = 0 Then
-                        DIOsetOutputConfig(G_CardHandle, 16, 8, 0, 5)
+                        DIOsetOutputConfig(G_CardHandle, Z1, SIG_TC_OUT0, 0, OUTENH_Z1_OUT0)
                     End If
                     If index = 1 Then
-                        DIOsetOutputConfig(G_CardHandle, 16, 9, 0, 6)
+                        DIOsetOutputConfig(G_CardHandle, Z1, SIG_TC_OUT1, 0, OUTENH_Z1_OUT1)
                     End If
                     If index = 2 Then
-                        DIOsetOutputConfig(G_CardHandle, 16, 10, 0, 7)
+                        DIOsetOutputConfig(G_CardHandle, Z1, SIG_TC_OUT2, 0, OUTENH_Z1_OUT2)
                     End If
                 End If
-                If chip = 20 Then
+                If chip = Z2 Then
                     If index = 0 Then
-                        DIOsetOutputConfig(G_CardHandle, 20, 8, 0, 8)
+                        DIOsetOutputConfig(G_CardHandle, Z2, SIG_TC_OUT0, 0, OUTENH_Z2_OUT0)
                     End If
                     If index = 1 Then
-                        DIOsetOutputConfig(G_CardHandle, 20, 9, 0, 9)
+                        DIOsetOutputConfig(G_CardHandle, Z2, SIG_TC_OUT1, 0, OUTENH_Z2_OUT1)
                     End If
                     If index = 2 Then
-                        DIOsetOutputConfig(G_CardHandle, 20, 10, 0, 10)
+                        DIOsetOutputConfig(G_CardHandle, Z2, SIG_TC_OUT2, 0, OUTENH_Z2_OUT2)
                     End If
                 End If
 
-            Case 296
-                If chip = 16 Then
+            Case PCIE296
+                If chip = Z1 Then
                     If index = 0 Then
-                        DIOsetOutputConfig(G_CardHandle, 12, 4, 0, 5)
-                        DIOsetOutputConfig(G_CardHandle, 12, 3, 1, 5)
+                        DIOsetOutputConfig(G_CardHandle, Y2, SIG_PPI_A4, 0, OUTENH_Z1_OUT0)
+                        DIOsetOutputConfig(G_CardHandle, Y2, SIG_PPI_A3, 1, OUTENH_Z1_OUT0)
                     End If
                     If index = 1 Then
-                        DIOsetOutputConfig(G_CardHandle, 12, 23, 0, 6)
+                        DIOsetOutputConfig(G_CardHandle, Y2, SIG_PPI_C7, 0, OUTENH_Z1_OUT1)
                     End If
                     If index = 2 Then
-                        DIOsetOutputConfig(G_CardHandle, 12, 20, 0, 7)
+                        DIOsetOutputConfig(G_CardHandle, Y2, SIG_PPI_C4, 0, OUTENH_Z1_OUT2)
                     End If
                 End If
-                If chip = 20 Then
+                If chip = Z2 Then
                     If index = 0 Then
-                        DIOsetOutputConfig(G_CardHandle, 12, 16, 0, 8)
-                        DIOsetOutputConfig(G_CardHandle, 12, 15, 1, 8)
+                        DIOsetOutputConfig(G_CardHandle, Y2, SIG_PPI_C0, 0, OUTENH_Z2_OUT0)
+                        DIOsetOutputConfig(G_CardHandle, Y2, SIG_PPI_B7, 1, OUTENH_Z2_OUT0)
                     End If
                     If index = 1 Then
-                        DIOsetOutputConfig(G_CardHandle, 12, 12, 0, 9)
+                        DIOsetOutputConfig(G_CardHandle, Y2, SIG_PPI_B4, 0, OUTENH_Z2_OUT1)
                     End If
                     If index = 2 Then
-                        DIOsetOutputConfig(G_CardHandle, 12, 9, 0, 10)
+                        DIOsetOutputConfig(G_CardHandle, Y2, SIG_PPI_B1, 0, OUTENH_Z2_OUT2)
                     End If
                 End If
 
@@ -450,17 +445,17 @@ Partial Public Class FormPWM
 
         ' The ratio runs from 0 to 1: 500/1000 gives 0.5. It is inverted for the Mark/Space
         ' direction, as in TrackBarMS_ValueChanged.
-        leftMS = 1.0 - TrackBarMS.Value / TrackBarMS.Maximum
+        dutyCycle = 1.0 - TrackBarMS.Value / TrackBarMS.Maximum
 
 
         log10max = Math.Log10(5000000.0)
-        freq = TrackBarFreq.Value * log10max / TrackBarFreq.Maximum
-        rightMS = Math.Pow(10.0, freq)
-        If rightMS <= 0.01526 Then rightMS = 0.01526
+        logFreq = TrackBarFreq.Value * log10max / TrackBarFreq.Maximum
+        trainFreq = Math.Pow(10.0, logFreq)
+        If trainFreq <= 0.01526 Then trainFreq = 0.01526
 
         ' The gate is the combo index, in the order GAT_VCC=0, GAT_GND=1, GAT_EXT=2, GAT_OUTN_2=3.
         ' Inserting or reordering items changes the gate sent.
-        G_PWMHandle = TCsetPWMTrain(G_CardHandle, chip, index, -1, -1, CType(ComboGate.SelectedIndex, Int16), leftMS, rightMS)
+        G_PWMHandle = TCsetPWMTrain(G_CardHandle, chip, index, -1, -1, CType(ComboGate.SelectedIndex, Int16), dutyCycle, trainFreq)
 
         If G_PWMHandle < 0 Then
             Call ReportError(G_PWMHandle)
@@ -494,11 +489,11 @@ Partial Public Class FormPWM
             EnableContainer(PanelFreqMS, Not PanelFreqMS.Enabled)
             Dim flg As Int16
             If PanelFreqMS.Enabled Then
-                flg = CType(1, Int16)
+                flg = 1
             Else
-                flg = CType(0, Int16)
+                flg = 0
             End If
-            TCcontrolPWMTrain(G_CardHandle, G_PWMHandle, CType(1, Int16), flg)
+            TCcontrolPWMTrain(G_CardHandle, G_PWMHandle, 1, flg)
         End If
     End Sub
 
@@ -509,35 +504,35 @@ Partial Public Class FormPWM
     End Sub
 
     Private Sub TrackBarFreq_ValueChanged(sender As Object, e As EventArgs) Handles TrackBarFreq.ValueChanged
-        Dim log10max As Double, freq As Double, rightMS As Double
+        Dim log10max As Double, logFreq As Double, trainFreq As Double
 
         log10max = Math.Log10(5000000.0)
-        freq = TrackBarFreq.Value * log10max / TrackBarFreq.Maximum
-        rightMS = Math.Pow(10.0, freq)
-        If rightMS <= 0.01526 Then rightMS = 0.01526
+        logFreq = TrackBarFreq.Value * log10max / TrackBarFreq.Maximum
+        trainFreq = Math.Pow(10.0, logFreq)
+        If trainFreq <= 0.01526 Then trainFreq = 0.01526
 
         ' The unit and precision depend on the size of the value. For example, 2500 shows "2.50
         ' KHZ" and 250000 shows "250 KHZ".
-        If rightMS > 1000000 Then
-            LabelActFreq.Text = Format(rightMS / 1000000.0, "0.00") + " MHZ"
+        If trainFreq > 1000000 Then
+            LabelActFreq.Text = Format(trainFreq / 1000000.0, "0.00") + " MHZ"
 
-        ElseIf rightMS > 100000 Then
-            LabelActFreq.Text = Format(rightMS / 1000.0, "0") + " KHZ"
+        ElseIf trainFreq > 100000 Then
+            LabelActFreq.Text = Format(trainFreq / 1000.0, "0") + " KHZ"
 
-        ElseIf rightMS > 10000 Then
-            LabelActFreq.Text = Format(rightMS / 1000.0, "0.0") + " KHZ"
+        ElseIf trainFreq > 10000 Then
+            LabelActFreq.Text = Format(trainFreq / 1000.0, "0.0") + " KHZ"
 
-        ElseIf rightMS > 1000 Then
-            LabelActFreq.Text = Format(rightMS / 1000.0, "0.00") + " KHZ"
+        ElseIf trainFreq > 1000 Then
+            LabelActFreq.Text = Format(trainFreq / 1000.0, "0.00") + " KHZ"
 
-        ElseIf rightMS > 100 Then
-            LabelActFreq.Text = Format(rightMS, "0.0") + " HZ"
+        ElseIf trainFreq > 100 Then
+            LabelActFreq.Text = Format(trainFreq, "0.0") + " HZ"
 
-        ElseIf rightMS > 10 Then
-            LabelActFreq.Text = Format(rightMS, "0.00") + " HZ"
+        ElseIf trainFreq > 10 Then
+            LabelActFreq.Text = Format(trainFreq, "0.00") + " HZ"
 
         Else
-            LabelActFreq.Text = Format(rightMS, "0.000") + " HZ"
+            LabelActFreq.Text = Format(trainFreq, "0.000") + " HZ"
         End If
 
         ' Refresh repaints the label at once while the slider is being dragged.
@@ -546,23 +541,23 @@ Partial Public Class FormPWM
         ' The new frequency reaches the hardware only while a train exists. Otherwise only the
         ' label changes.
         If G_PWMHandle >= 0 Then
-            TCchangePWMTrainFreq(G_CardHandle, G_PWMHandle, rightMS)
+            TCchangePWMTrainFreq(G_CardHandle, G_PWMHandle, trainFreq)
         End If
     End Sub
 
     Private Sub TrackBarMS_ValueChanged(sender As Object, e As EventArgs) Handles TrackBarMS.ValueChanged
-        Dim leftMS As Double
+        Dim dutyCycle As Double
 
         ' The label shows the slider as a percentage: 500 shows "50.00 %".
-        leftMS = TrackBarMS.Value / TrackBarMS.Maximum
+        dutyCycle = TrackBarMS.Value / TrackBarMS.Maximum
 
-        LabelActMS.Text = Format(leftMS * 100, "0.00") + " %"
+        LabelActMS.Text = Format(dutyCycle * 100, "0.00") + " %"
 
         If G_PWMHandle >= 0 Then
             ' Invert due to Mark/Space direction
-            leftMS = 1.0 - leftMS
+            dutyCycle = 1.0 - dutyCycle
 
-            TCchangePWMTrainDutyCycle(G_CardHandle, G_PWMHandle, leftMS)
+            TCchangePWMTrainDutyCycle(G_CardHandle, G_PWMHandle, dutyCycle)
         End If
     End Sub
 
