@@ -25,7 +25,7 @@ Public Class FormMeter
   Public Sub SetBoardList(ByVal Cardtypes() As Int16)
 
     Dim boardCount As Int32 = Cardtypes.Length
-    Dim e As Int16 = 0
+    Dim boardNum As Int16 = 0
 
     Dim CardIndex As Int32
 
@@ -35,37 +35,37 @@ Public Class FormMeter
     'Set to start cycle losting all boards' description
     'Only those boards which agree will be listed
 
-    Dim c As Norrabex.DIO_TC.DIO_TC.Board_Details_T
-    Dim i As Int16 = 0
+    Dim details As Norrabex.DIO_TC.DIO_TC.Board_Details_T
+    Dim numCards As Int16 = 0
 
     ' Every board number from 0 to 255 is asked for. Exit For lists a board only once, even if it
     ' matches several wanted types.
-    For e = 0 To 255
-      ' e is a number that you need to "ask" the dio_tc.dll about          
+    For boardNum = 0 To 255
+      ' boardNum is a number that you need to "ask" the dio_tc.dll about          
       ' To find what model type (if any) you may have.         
-      Dim ret As New Int32
-      ret = Norrabex.DIO_TC.DIO_TC.GetBoardDetailsEx(e, c)
+      Dim ret As Int32
+      ret = Norrabex.DIO_TC.DIO_TC.GetBoardDetailsEx(boardNum, details)
       '   If a board is found then get the models type
       If ret = 0 Then
         'If the Card Type Matches any we wire to then allow it to be added
         For CardIndex = 0 To boardCount - 1
           Dim cardDet As cardDetails
-          If Norrabex.DIO_TC.DIO_TC.BoardTypeMatchesModel(c.boardtype, Cardtypes(CardIndex)) = 1 Then
+          If Norrabex.DIO_TC.DIO_TC.BoardTypeMatchesModel(details.boardtype, Cardtypes(CardIndex)) = 1 Then
             cardDet = New cardDetails()
-            cardDet.Details = c
+            cardDet.Details = details
             ' Each entry added to cards is matched by an entry in ComboModel. BtnRegister_Click
             ' relies on both lists sharing the same index.
             cards.Add(cardDet)
-            ComboModel.Items.Add(c.cardDesc)
+            ComboModel.Items.Add(details.cardDesc)
 
-            i = i + 1
+            numCards = numCards + 1
             Exit For
           End If
         Next
       End If
     Next
-    ' The counter i holds the number of boards listed. With none, the Use button stays disabled.
-    If i = 0 Then
+    ' numCards holds the number of boards listed. With none, the Use button stays disabled.
+    If numCards = 0 Then
       ComboModel.ForeColor = Color.Red
       ComboModel.Text = "NO SUPPORTED CARDS AVAILABLE!"
       BtnRegister.Enabled = False
@@ -76,7 +76,7 @@ Public Class FormMeter
   End Sub
 
   '*****Reporting error Code
-  Public Sub RepportError(ByVal code As Int16)
+  Public Sub ReportError(ByVal code As Int16)
     Dim text As String = Norrabex.DIO_TC.DIO_TC.GetErrorMessage(code)
     MessageBox.Show(text, "DIO_TC DLL Error", MessageBoxButtons.OKCancel, MessageBoxIcon.Information)
   End Sub
@@ -92,8 +92,8 @@ Public Class FormMeter
     G_CardHandle = -1
     '***** Setting the list of valid cards for this application
     Dim ValidCards(1) As Int16
-    ValidCards(0) = 230
-    ValidCards(1) = 260
+    ValidCards(0) = Norrabex.DIO_TC.DIO_TC.PCI230
+    ValidCards(1) = Norrabex.DIO_TC.DIO_TC.PCI260
     G_CardHandle = -1
     ' The value 3 matches the Tag of the ±10 V button, which is checked by default.
     G_CurrentPCI230_Range = 3
@@ -120,10 +120,10 @@ Public Class FormMeter
     Dim cardDet As cardDetails
     If ComboModel.SelectedIndex >= 0 AndAlso ComboModel.SelectedIndex < cards.Count Then
       cardDet = CType(cards(ComboModel.SelectedIndex), cardDetails)
-      ' A negative return is an error code rather than a handle, and it is passed to RepportError.
+      ' A negative return is an error code rather than a handle, and it is passed to ReportError.
       G_CardHandle = Norrabex.DIO_TC.DIO_TC.registerBoardEx(cardDet.Details.cardNo)
       If G_CardHandle < 0 Then
-        RepportError(G_CardHandle)
+        ReportError(G_CardHandle)
       Else
 
         ComboModel.Enabled = False
@@ -141,7 +141,7 @@ Public Class FormMeter
   Private Sub FillControlsWithResources(ByVal Details As Norrabex.DIO_TC.DIO_TC.Board_Details_T)
     G_CardDetails = Details
     Select Case G_CardDetails.model
-      Case 230, 260
+      Case Norrabex.DIO_TC.DIO_TC.PCI230, Norrabex.DIO_TC.DIO_TC.PCI260
         ' Cards with hwVersion above 0 use the full 16-bit count scale. Earlier cards use the
         ' smaller full-scale counts.
         If G_CardDetails.hwVersion > 0 Then
@@ -160,7 +160,7 @@ Public Class FormMeter
     Dim rb As RadioButton = CType(sender, RadioButton)
     ' The Tag holds the channel number as text.
     Dim channel As Integer = CInt(rb.Tag)
-    Dim value As Boolean = CBool(rb.Checked)
+    Dim value As Boolean = rb.Checked
     If value = True Then
       If channel <> G_Channel Then
         G_Channel = channel
@@ -171,7 +171,7 @@ Public Class FormMeter
   Private Sub radioButtonPCI230_Range_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles radioButtonPCI230_Bi_1_25.CheckedChanged, radioButtonPCI230_Bi_2_5.CheckedChanged, radioButtonPCI230_Bi_5.CheckedChanged, radioButtonPCI230_Bi_10.CheckedChanged, radioButtonPCI230_Uni_2_5.CheckedChanged, radioButtonPCI230_Uni_5.CheckedChanged, radioButtonPCI230_Uni_10.CheckedChanged, radioButtonPCI230_Uni_20.CheckedChanged
     Dim rb As RadioButton = CType(sender, RadioButton)
     Dim range As Integer = CInt(rb.Tag)
-    Dim value As Boolean = CBool(rb.Checked)
+    Dim value As Boolean = rb.Checked
     If value = True Then
       G_CurrentPCI230_Range = range
     End If
@@ -236,7 +236,7 @@ Public Class FormMeter
     voltrange = UniScale
 
     Select Case G_CardDetails.model
-      Case 230, 260
+      Case Norrabex.DIO_TC.DIO_TC.PCI230, Norrabex.DIO_TC.DIO_TC.PCI260
         ' Range codes 0 to 3 are bipolar and 4 to 7 are unipolar. They come from the range
         ' buttons' Tag values, so the Tags and this test must stay in step.
         If G_CurrentPCI230_Range < 4 Then
