@@ -22,21 +22,21 @@ Public Class FormTCCount
 
     Public Sub SetBoardList(ByVal Cardtypes() As Short)
 
-        Dim BoardTypeNo, FoundCardTypes As Short
+        Dim BoardNo, FoundCards As Short
         Dim index As Integer
         Dim NumOfSpecs As Integer = Cardtypes.Length
         Dim BoardDetails As Board_Details_T
 
         comboModel.Items.Clear()
         'try all possible cards
-        FoundCardTypes = 0
+        FoundCards = 0
         'declare card details struct
         BoardDetails = New Board_Details_T
         'for each possible card
-        For BoardTypeNo = 0 To 255
+        For BoardNo = 0 To 255
 
             'get the details
-            If GetBoardDetailsEx(BoardTypeNo, BoardDetails) = 0 Then
+            If GetBoardDetailsEx(BoardNo, BoardDetails) = 0 Then
 
                 'see if its an acceptable card
                 For index = 0 To NumOfSpecs - 1
@@ -52,7 +52,7 @@ Public Class FormTCCount
                         cards.Add(cardDetail)
                         'add the card to the comboBox
                         comboModel.Items.Add(BoardDetails.cardDesc)
-                        FoundCardTypes = FoundCardTypes + 1
+                        FoundCards = FoundCards + 1
                         ' Now we have added the card there is no need to continue
                         ' the inner for loop, that checks if the card is acceptable 
                         Exit For
@@ -64,7 +64,7 @@ Public Class FormTCCount
         Next
 
         'if no cards found then change boxes to reflect this
-        If FoundCardTypes = 0 Then
+        If FoundCards = 0 Then
             ' With no cards found, the Use button stays disabled, so no card can be registered.
             comboModel.ForeColor = System.Drawing.Color.Red
             comboModel.Text = "NO SUPPORTED CARDS AVAILABLE!"
@@ -93,15 +93,15 @@ Public Class FormTCCount
         G_CardHandle = -1
 
         'initialise card supported list
-        CardList(0) = 212 'PC212 32 channels 20kV/ms d-i/o, counter timer
-        CardList(1) = 215 'PCI215 224 channels 20kV/ms d-i/o
-        CardList(2) = 218 'PCI218 0 channels 20kV/ms d-i/o, high current
-        CardList(3) = 224 'PCI224 48 channels 200kV/ms d-i/o, counter timer
-        CardList(4) = 230 'PCI230 32 channels 200kV/ms d-i/o, 32 bit event counters
-        CardList(5) = 234 'PCI234 64 channels 200kV/ms d-i/o
-        CardList(6) = 260 'PCI260 64 channels 200kV/ms d-i/o, counter timer
-        CardList(7) = 3236 '32 Channel Counter Timer (quartz clocks)
-        CardList(8) = 296 '32 Channel Counter Timer (crystal clocks)
+        CardList(0) = PC212E 'PC212 32 channels 20kV/ms d-i/o, counter timer
+        CardList(1) = PCI215 'PCI215 224 channels 20kV/ms d-i/o
+        CardList(2) = PC218E 'PCI218 0 channels 20kV/ms d-i/o, high current
+        CardList(3) = PCI224 'PCI224 48 channels 200kV/ms d-i/o, counter timer
+        CardList(4) = PCI230 'PCI230 32 channels 200kV/ms d-i/o, 32 bit event counters
+        CardList(5) = PCI234 'PCI234 64 channels 200kV/ms d-i/o
+        CardList(6) = PCI260 'PCI260 64 channels 200kV/ms d-i/o, counter timer
+        CardList(7) = PCIE236alt '32 Channel Counter Timer (quartz clocks)
+        CardList(8) = PCIE296 '32 Channel Counter Timer (crystal clocks)
 
         'request card resources
         AllGroups(0) = "X1" 'first group of 16 input/output lines
@@ -171,7 +171,7 @@ Public Class FormTCCount
     End Sub
 
     Private Sub FillControlsWithResources(ByRef details As Board_Details_T)
-        Dim CorrectGroupHandle As Short = -1
+        Dim AvailableGroup As Short = -1
         comboChip.Items.Clear()
         Dim ResourceIndex As Short
         For ResourceIndex = 0 To AllGroups.Length - 1
@@ -179,12 +179,12 @@ Public Class FormTCCount
             ' Groups are numbered in steps of 4, so AllGroups index 2 ("Y1") is probed as group 8.
             Dim Group As Short = ResourceIndex * 4
             If (TCisAvailable(G_CardHandle, Group, 0) = 1) Then
-                comboChip.Items().Add(AllGroups(ResourceIndex))
+                comboChip.Items.Add(AllGroups(ResourceIndex))
                 ' This ends up as the last available group, which is used for the clock probe.
-                CorrectGroupHandle = Group
+                AvailableGroup = Group
             End If
         Next
-        If (CorrectGroupHandle < 0) Then
+        If (AvailableGroup < 0) Then
             BtnStart.Enabled = False
             comboChip.Items.Add("NONE")
         End If
@@ -192,11 +192,11 @@ Public Class FormTCCount
         '-----------------------------------------
         'GET CLOCK: Read clock on board
         Dim ClockCode As Short
-        If (CorrectGroupHandle >= 0) Then
-            ' This sets channel 0 of the last available group to clock code 1, then reads it back.
-            ' A result of -1 hides the clock choice.
-            Call TCsetClock(G_CardHandle, CorrectGroupHandle, 0, 1)
-            If (TCgetClock(G_CardHandle, CorrectGroupHandle, 0, ClockCode) = -1) Then
+        If (AvailableGroup >= 0) Then
+            ' This sets channel 0 of the last available group to the 10 MHz clock, then reads it
+            ' back. A result of -1 hides the clock choice.
+            Call TCsetClock(G_CardHandle, AvailableGroup, 0, CLK_10MHZ)
+            If (TCgetClock(G_CardHandle, AvailableGroup, 0, ClockCode) = -1) Then
                 LabelClock.Visible = False
                 comboClock.Visible = False
             End If
