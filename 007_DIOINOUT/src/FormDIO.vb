@@ -61,14 +61,12 @@ Public Class FormDIO
         comboModel.Items.Clear()
         Dim elemadded, cardno As Int16
         elemadded = 0
-        cardno = 0
         board_details = New Norrabex.DIO_TC.DIO_TC.Board_Details_T
         ' Every card number from 0 to 255 is probed. Numbers that return a nonzero code are
         ' skipped.
         For cardno = 0 To 255
             retcode = Norrabex.DIO_TC.DIO_TC.GetBoardDetailsEx(cardno, board_details)
             If retcode = 0 Then
-                index = 0
                 For index = 0 To numelements - 1
                     If Norrabex.DIO_TC.DIO_TC.BoardTypeMatchesModel(board_details.boardtype, Cardtypes(index)) = 1 Then
                         Dim card As New cardDetails
@@ -106,21 +104,21 @@ Public Class FormDIO
     Private Sub FormDIO_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This must exist before SetBoardList, which adds to it.
         cards = New ArrayList()
-        Dim ary32(9) As Int16
+        Dim supportedCards(9) As Int16
 
         'Cards supported in 158 and more-----------------
-        ary32(0) = 212
-        ary32(1) = 214
-        ary32(2) = 215
-        ary32(3) = 263
-        ary32(4) = 272
-        ary32(5) = 30
-        ary32(6) = 36
-        ary32(7) = 230
-        ary32(8) = 3236
-        ary32(9) = 296
+        supportedCards(0) = Norrabex.DIO_TC.DIO_TC.PC212E
+        supportedCards(1) = Norrabex.DIO_TC.DIO_TC.PC214E
+        supportedCards(2) = Norrabex.DIO_TC.DIO_TC.PC215E
+        supportedCards(3) = Norrabex.DIO_TC.DIO_TC.PC263
+        supportedCards(4) = Norrabex.DIO_TC.DIO_TC.PC272E
+        supportedCards(5) = Norrabex.DIO_TC.DIO_TC.PC30AT
+        supportedCards(6) = Norrabex.DIO_TC.DIO_TC.PC36AT
+        supportedCards(7) = Norrabex.DIO_TC.DIO_TC.PCI230
+        supportedCards(8) = Norrabex.DIO_TC.DIO_TC.PCIE236alt
+        supportedCards(9) = Norrabex.DIO_TC.DIO_TC.PCIE296
 
-        SetBoardList(ary32)
+        SetBoardList(supportedCards)
 
         AllGroups = New ArrayList()
         AllGroups.Add("PPIX1")
@@ -247,7 +245,7 @@ Public Class FormDIO
 
         For grp = 0 To CType(AllGroups.Count - 1, Int16)
             ' Chip addresses step by 4. For example, group 2 (PPIY1) is address 8.
-            PPIChip = CType(grp * 4, Int16)
+            PPIChip = grp * 4
             If (1 = Norrabex.DIO_TC.DIO_TC.DIOisAvailable(G_CardHandle, CType(PPIChip, Int16))) Then
                 Norrabex.DIO_TC.DIO_TC.DIOsetChanWidth(G_CardHandle, CType(PPIChip, Int16), 1)
 
@@ -284,7 +282,7 @@ Public Class FormDIO
         Next
 
         ' Model 263 shows only ports A and B, locked to Out.
-        If (details.model = 263) Then
+        If (details.model = Norrabex.DIO_TC.DIO_TC.PC263) Then
             GroupBox3.Visible = False
             GroupBox4.Visible = False
 
