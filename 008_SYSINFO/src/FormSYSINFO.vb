@@ -79,7 +79,7 @@ Partial Public Class FormSYSINFO
             ' The loop does not stop at the first card. Every board that registers and answers
             ' overwrites the driver version text.
             While (cnt <= 255)
-                handle = DIO_TC.registerBoardEx((cnt))
+                handle = DIO_TC.registerBoardEx(cnt)
                 If (handle >= 0) Then
                     errNo = DIO_TC.DIO_TC_driverVersion(handle, driverVersion)
                     If (errNo = 0) Then
@@ -91,7 +91,7 @@ Partial Public Class FormSYSINFO
                         EditDriverVersion.Text = (driverVersion \ 256) & "." & Format(driverVersion Mod 256, "00")
                     End If
 
-                    ' We found a valid card, get 
+                    ' We found a valid card, so free it again
                     DIO_TC.FreeBoard(handle)
                 End If
 
